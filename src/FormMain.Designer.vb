@@ -1,0 +1,52 @@
+Partial Class FormMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents TreeView As System.Windows.Forms.TreeView
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents radSelKind As System.Windows.Forms.RadioButton
+    Friend WithEvents radSelGou As System.Windows.Forms.RadioButton
+    Friend WithEvents StatusStrip As System.Windows.Forms.StatusStrip
+    Friend WithEvents ToolsMsg As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents MenuMain As System.Windows.Forms.MenuStrip
+    Friend WithEvents MenusFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenusFileNew As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents toolStripSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenusFileNsave As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents toolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenusFileEnd As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenusTool As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenusToolCastamu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenusHelp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenusHelpSetumei As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents toolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenusHelpVerinfo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents picBaseFile As System.Windows.Forms.PictureBox
+    Friend WithEvents lblBaseFile As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents picSampleFile As System.Windows.Forms.PictureBox
+    Friend WithEvents btnClrCopy As System.Windows.Forms.Button
+    Friend WithEvents lblHoukoumaku As System.Windows.Forms.Label
+    Friend WithEvents picHoukouMaku As System.Windows.Forms.PictureBox
+    Friend WithEvents lblSyubetuFuda As System.Windows.Forms.Label
+    Friend WithEvents picSyubetuFuda As System.Windows.Forms.PictureBox
+    Friend WithEvents lblGousyaFuda As System.Windows.Forms.Label
+    Friend WithEvents picGousyaFuda As System.Windows.Forms.PictureBox
+    Friend WithEvents lblHeadMark As System.Windows.Forms.Label
+    Friend WithEvents picHeadMark As System.Windows.Forms.PictureBox
+    Friend WithEvents picIkisakiMaku As System.Windows.Forms.PictureBox
+    Friend WithEvents picSyahyo As System.Windows.Forms.PictureBox
+    Friend WithEvents picKumeiFuda As System.Windows.Forms.PictureBox
+    Friend WithEvents lblIkisakiMaku As System.Windows.Forms.Label
+    Friend WithEvents lblSyahyo As System.Windows.Forms.Label
+    Friend WithEvents lblKumeiFuda As System.Windows.Forms.Label
+    Friend WithEvents picMakerPlate As System.Windows.Forms.PictureBox
+    Friend WithEvents lblMakerPlate As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents btnPreview As System.Windows.Forms.Button
+    Friend WithEvents picPreview As System.Windows.Forms.PictureBox
+    Friend WithEvents btnSave As System.Windows.Forms.Button
+    Friend WithEvents picLink As System.Windows.Forms.PictureBox
+    Friend WithEvents ToolTip As System.Windows.Forms.ToolTip
+End Class
