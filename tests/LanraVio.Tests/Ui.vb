@@ -1,0 +1,131 @@
+Imports System.Reflection
+Imports System.Threading
+
+''' <summary>
+''' Runs test bodies on one UI thread (WinForms state and the My.Forms default instances belong to
+''' the thread that made them) and answers the modal dialogs that a body opens.
+''' </summary>
+Friend Module Ui
+    Private ReadOnly mWork As New Concurrent.BlockingCollection(Of Action)
+    Private mThread As Thread
+    Private ReadOnly mClaimed As New HashSet(Of Form)
+    Private mUnexpected As New List(Of String)
+    Private mHandlerFailure As Exception
+    Private ReadOnly mSuspects As New HashSet(Of Form)
+
+    ''' <summary>Texts of the modal dialogs answered in the current Run, in order.</summary>
+    Friend Messages As New List(Of String)
+
+    ''' <summary>
+    ''' Runs the body on the UI thread and waits for it. Fails when it throws or when a modal dialog
+    ''' opened that no Expect/Answer was waiting for (such a dialog is closed after a while).
+    ''' </summary>
+    Friend Sub Run(body As Action)
+        If mThread Is Nothing Then
+            mThread = New Thread(Sub()
+                                     For Each work In mWork.GetConsumingEnumerable()
+                                         work()
+                                     Next
+                                 End Sub)
+            mThread.IsBackground = True
+            mThread.SetApartmentState(ApartmentState.STA)
+            mThread.Start()
+        End If
+        Dim failure As Exception = Nothing
+        Using done As New ManualResetEventSlim
+            mWork.Add(Sub()
+                          Messages = New List(Of String)
+                          mUnexpected = New List(Of String)
+                          mHandlerFailure = Nothing
+                          Dim watchdog As New Windows.Forms.Timer With {.Interval = 2000}
+                          AddHandler watchdog.Tick, Sub() CloseUnexpected()
+                          watchdog.Start()
+                          Try
+                              body()
+                          Catch ex As Exception
+                              failure = ex
+                          Finally
+                              watchdog.Dispose()
+                              done.Set()
+                          End Try
+                      End Sub)
+            If Not done.Wait(TimeSpan.FromMinutes(2)) Then Throw New TimeoutException("UI body did not finish")
+        End Using
+        If mHandlerFailure IsNot Nothing Then failure = mHandlerFailure
+        If failure IsNot Nothing Then Throw New Exception("UI body failed: " & failure.Message, failure)
+        If mUnexpected.Count > 0 Then Throw New Exception("unexpected dialog: " & String.Join(" / ", mUnexpected))
+    End Sub
+
+    ''' <summary>
+    ''' The next modal dialog that opens goes to the handler, which must close it. Call before the
+    ''' action that opens it; a handler may itself expect the dialogs its actions open.
+    ''' </summary>
+    Friend Sub Expect(handler As Action(Of Form))
+        Dim watch As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler watch.Tick, Sub()
+                                   Dim dlg = OpenDialog()
+                                   If dlg Is Nothing Then Return
+                                   watch.Dispose()
+                                   mClaimed.Add(dlg)
+                                   Messages.Add(TextOf(dlg))
+                                   Try
+                                       handler(dlg)
+                                   Catch ex As Exception
+                                       ' Kept for Run to rethrow; the dialog is closed so the body goes on.
+                                       If mHandlerFailure Is Nothing Then mHandlerFailure = ex
+                                       If dlg.Visible Then dlg.DialogResult = DialogResult.Cancel
+                                   End Try
+                               End Sub
+        watch.Start()
+    End Sub
+
+    ''' <summary>Answers the next message box (or dialog) with the given result.</summary>
+    Friend Sub Answer(result As DialogResult)
+        Expect(Sub(dlg) dlg.DialogResult = result)
+    End Sub
+
+    ''' <summary>The message of a message box, or the title of any other dialog.</summary>
+    Friend Function TextOf(dlg As Form) As String
+        Dim field = dlg.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+        Return If(field Is Nothing, dlg.Text, CStr(field.GetValue(dlg)))
+    End Function
+
+    ''' <summary>The CommonDialog (file or folder dialog) that a dialog form belongs to.</summary>
+    Friend Function OwnerOf(dlg As Form) As CommonDialog
+        Return CType(dlg.GetType().GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dlg), CommonDialog)
+    End Function
+
+    ''' <summary>Calls a protected or private member of a control, as a user's action would.</summary>
+    Friend Sub Raise(target As Object, method As String, ParamArray args() As Object)
+        target.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(target, args)
+    End Sub
+
+    ''' <summary>
+    ''' Starts the program afresh: the main window's default instance is disposed and a new one is
+    ''' shown, which reads XMLDB and the settings file (deleted first unless kept).
+    ''' </summary>
+    Friend Function StartMain(Optional keepSettings As Boolean = False) As FormMain
+        Global.LanraVio.My.MyProject.Forms.FormMain = Nothing
+        If Not keepSettings Then IO.File.Delete(IO.Path.Combine(Application.StartupPath, "XMLDB", "AppSetting.xml"))
+        Dim main = Global.LanraVio.My.MyProject.Forms.FormMain
+        main.Show()
+        Return main
+    End Function
+
+    Private Function OpenDialog() As Form
+        For Each f As Form In Application.OpenForms
+            If f.Modal AndAlso f.Visible AndAlso Not mClaimed.Contains(f) Then Return f
+        Next
+        Return Nothing
+    End Function
+
+    Private Sub CloseUnexpected()
+        Dim dlg = OpenDialog()
+        If dlg Is Nothing Then Return
+        ' Seen on two ticks in a row: no Expect is coming for it.
+        If mSuspects.Add(dlg) Then Return
+        mClaimed.Add(dlg)
+        mUnexpected.Add(TextOf(dlg))
+        dlg.DialogResult = DialogResult.Cancel
+    End Sub
+End Module
