@@ -15,8 +15,9 @@ fi
 export MONO_IOMAP=all
 case "${1:-}" in
   test)
-    dotnet build tests/LanraVio.Tests -nologo -v q
     out=tests/LanraVio.Tests/bin/Debug/net48
+    rm -rf "$out/XMLDB" "$out/_parts"   # the data the tests change is copied afresh
+    dotnet build tests/LanraVio.Tests -nologo -v q
     cp "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net48/* "$out"
     cd "$out"
     set +e
@@ -31,9 +32,13 @@ case "${1:-}" in
     ;;
   start)
     dotnet build src -nologo -v q
+    dotnet build stubs/TextureSite -nologo -v q
+    # the texture site's stand-in; the program's downloads reach it through http_proxy
+    mono stubs/TextureSite/bin/Debug/net48/TextureSite.exe "${SITE_PORT:-8123}" &
+    trap 'kill $!' EXIT
+    export http_proxy="http://127.0.0.1:${SITE_PORT:-8123}"
     cd src/bin/Debug/net48
-    if [ -z "${DISPLAY:-}" ]; then exec xvfb-run -a -s "-screen 0 1280x1024x24" mono LanraVio.exe; fi
-    exec mono LanraVio.exe
+    if [ -z "${DISPLAY:-}" ]; then xvfb-run -a -s "-screen 0 1280x1024x24" mono LanraVio.exe; else mono LanraVio.exe; fi
     ;;
   *) echo "usage: $0 test|start" >&2; exit 2 ;;
 esac

@@ -156,6 +156,7 @@ Partial Public Class FormMain
             srsc = New StreamReader("XMLDB\GouCategory.xsd", System.Text.Encoding.UTF8)
             madoTbl = New DataTable("GouCategory")
             madoTbl.ReadXmlSchema(srsc)
+            srsc.Dispose()
             ' The table is reached afterwards only by name through madoDset.Tables, so the madoTbl
             ' field is cleared after each step.
             madoDset.Tables.Add(madoTbl)
@@ -164,24 +165,29 @@ Partial Public Class FormMain
             'VRM
             sr = New StreamReader("XMLDB\GouCategory.xml", System.Text.Encoding.UTF8)
             madoDset.Tables("GouCategory").ReadXml(sr)
+            sr.Dispose()
             '２：Cat２（CarCategory）Table
             srsc = New StreamReader("XMLDB\CarCategory.xsd", System.Text.Encoding.UTF8)
             madoTbl = New DataTable("CarCategory")
             madoTbl.ReadXmlSchema(srsc)
+            srsc.Dispose()
             madoDset.Tables.Add(madoTbl)
             madoTbl.Dispose()
             madoTbl = Nothing
             sr = New StreamReader("XMLDB\CarCategory.xml", System.Text.Encoding.UTF8)
             madoDset.Tables("CarCategory").ReadXml(sr)
+            sr.Dispose()
             '３：部品テーブル（Parts）Table
             srsc = New StreamReader("XMLDB\Parts.xsd", System.Text.Encoding.UTF8)
             madoTbl = New DataTable("Parts")
             madoTbl.ReadXmlSchema(srsc)
+            srsc.Dispose()
             madoDset.Tables.Add(madoTbl)
             madoTbl.Dispose()
             madoTbl = Nothing
             sr = New StreamReader("XMLDB\Parts.xml", System.Text.Encoding.UTF8)
             madoDset.Tables("Parts").ReadXml(sr)
+            sr.Dispose()
             '４：サブ部品テーブル（SubParts）Table
             srsc = New StreamReader("XMLDB\SubParts.xsd", System.Text.Encoding.UTF8)
             madoTbl = New DataTable("SubParts")

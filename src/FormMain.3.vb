@@ -438,8 +438,8 @@ Partial Public Class FormMain
 
                 ' ピクチャーボックスにファイル表示
                 ' フルパスの変数が nullだとダメだった。
-                strLocalBasepath = Application.StartupPath & "\_parts\000BaseFile\" & lblBaseFile.Text
-                strLocalSamplepath = Application.StartupPath & "\_parts\000BaseFile\" & strSampleFile
+                strLocalBasepath = IO.Path.Combine(Application.StartupPath, "_parts", "000BaseFile", lblBaseFile.Text)
+                strLocalSamplepath = IO.Path.Combine(Application.StartupPath, "_parts", "000BaseFile", strSampleFile)
 
                 ' The error image is shown first, so a failed load leaves it in place rather than
                 ' the previous vehicle's picture.

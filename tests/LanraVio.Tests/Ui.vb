@@ -9,16 +9,19 @@ Friend Module Ui
     Private ReadOnly mWork As New Concurrent.BlockingCollection(Of Action)
     Private mThread As Thread
     Private ReadOnly mClaimed As New HashSet(Of Form)
+    Private ReadOnly mSuspects As New HashSet(Of Form)
+    Private ReadOnly mPending As New Queue(Of Action(Of Form))
+    Private ReadOnly mTimers As New List(Of Windows.Forms.Timer)
     Private mUnexpected As New List(Of String)
     Private mHandlerFailure As Exception
-    Private ReadOnly mSuspects As New HashSet(Of Form)
 
     ''' <summary>Texts of the modal dialogs answered in the current Run, in order.</summary>
     Friend Messages As New List(Of String)
 
     ''' <summary>
-    ''' Runs the body on the UI thread and waits for it. Fails when it throws or when a modal dialog
-    ''' opened that no Expect/Answer was waiting for (such a dialog is closed after a while).
+    ''' Runs the body on the UI thread and waits for it. Fails when it or a dialog handler throws,
+    ''' when an expected dialog never opened, or when a dialog opened that nothing expected (that one
+    ''' is closed with Cancel after a while).
     ''' </summary>
     Friend Sub Run(body As Action)
         If mThread Is Nothing Then
@@ -37,15 +40,17 @@ Friend Module Ui
                           Messages = New List(Of String)
                           mUnexpected = New List(Of String)
                           mHandlerFailure = Nothing
-                          Dim watchdog As New Windows.Forms.Timer With {.Interval = 2000}
-                          AddHandler watchdog.Tick, Sub() CloseUnexpected()
-                          watchdog.Start()
+                          mPending.Clear()
+                          NewTimer(1000, AddressOf CloseUnexpected)
                           Try
                               body()
                           Catch ex As Exception
                               failure = ex
                           Finally
-                              watchdog.Dispose()
+                              For Each t In mTimers
+                                  t.Dispose()
+                              Next
+                              mTimers.Clear()
                               done.Set()
                           End Try
                       End Sub)
@@ -54,29 +59,31 @@ Friend Module Ui
         If mHandlerFailure IsNot Nothing Then failure = mHandlerFailure
         If failure IsNot Nothing Then Throw New Exception("UI body failed: " & failure.Message, failure)
         If mUnexpected.Count > 0 Then Throw New Exception("unexpected dialog: " & String.Join(" / ", mUnexpected))
+        If mPending.Count > 0 Then Throw New Exception(mPending.Count & " expected dialog(s) did not open")
     End Sub
 
     ''' <summary>
-    ''' The next modal dialog that opens goes to the handler, which must close it. Call before the
-    ''' action that opens it; a handler may itself expect the dialogs its actions open.
+    ''' The next modal dialog that opens goes to the handler, which must close it; handlers are
+    ''' served in the order they were given. Call before the action that opens the dialog; a handler
+    ''' may itself expect the dialogs its own actions open.
     ''' </summary>
     Friend Sub Expect(handler As Action(Of Form))
-        Dim watch As New Windows.Forms.Timer With {.Interval = 50}
-        AddHandler watch.Tick, Sub()
-                                   Dim dlg = OpenDialog()
-                                   If dlg Is Nothing Then Return
-                                   watch.Dispose()
-                                   mClaimed.Add(dlg)
-                                   Messages.Add(TextOf(dlg))
-                                   Try
-                                       handler(dlg)
-                                   Catch ex As Exception
-                                       ' Kept for Run to rethrow; the dialog is closed so the body goes on.
-                                       If mHandlerFailure Is Nothing Then mHandlerFailure = ex
-                                       If dlg.Visible Then dlg.DialogResult = DialogResult.Cancel
-                                   End Try
-                               End Sub
-        watch.Start()
+        mPending.Enqueue(handler)
+        Dim watch As Windows.Forms.Timer = Nothing
+        watch = NewTimer(50, Sub()
+                                 Dim dlg = OpenDialog()
+                                 If dlg Is Nothing Then Return
+                                 watch.Stop()
+                                 mClaimed.Add(dlg)
+                                 Messages.Add(TextOf(dlg))
+                                 Try
+                                     mPending.Dequeue()(dlg)
+                                 Catch ex As Exception
+                                     ' Kept for Run to rethrow; the dialog is closed so the body goes on.
+                                     If mHandlerFailure Is Nothing Then mHandlerFailure = ex
+                                     If dlg.Visible Then dlg.DialogResult = DialogResult.Cancel
+                                 End Try
+                             End Sub)
     End Sub
 
     ''' <summary>Answers the next message box (or dialog) with the given result.</summary>
@@ -110,6 +117,13 @@ Friend Module Ui
         Dim main = Global.LanraVio.My.MyProject.Forms.FormMain
         main.Show()
         Return main
+    End Function
+
+    Private Function NewTimer(interval As Integer, tick As Action) As Windows.Forms.Timer
+        NewTimer = New Windows.Forms.Timer With {.Interval = interval}
+        AddHandler NewTimer.Tick, Sub() tick()
+        mTimers.Add(NewTimer)
+        NewTimer.Start()
     End Function
 
     Private Function OpenDialog() As Form
