@@ -742,7 +742,6 @@ Partial Public Class FormMain
         Me.numIkisakiMakuW.Name = "numIkisakiMakuW"
         Me.numIkisakiMakuW.Size = New System.Drawing.Size(42, 19)
         Me.numIkisakiMakuW.TabIndex = 2
-        Me.numIkisakiMakuW.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numIkisakiMakuY
         '
@@ -752,7 +751,6 @@ Partial Public Class FormMain
         Me.numIkisakiMakuY.Name = "numIkisakiMakuY"
         Me.numIkisakiMakuY.Size = New System.Drawing.Size(42, 19)
         Me.numIkisakiMakuY.TabIndex = 1
-        Me.numIkisakiMakuY.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numIkisakiMakuH
         '
@@ -762,7 +760,6 @@ Partial Public Class FormMain
         Me.numIkisakiMakuH.Name = "numIkisakiMakuH"
         Me.numIkisakiMakuH.Size = New System.Drawing.Size(42, 19)
         Me.numIkisakiMakuH.TabIndex = 3
-        Me.numIkisakiMakuH.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numIkisakiMakuX
         '
@@ -772,7 +769,6 @@ Partial Public Class FormMain
         Me.numIkisakiMakuX.Name = "numIkisakiMakuX"
         Me.numIkisakiMakuX.Size = New System.Drawing.Size(42, 19)
         Me.numIkisakiMakuX.TabIndex = 0
-        Me.numIkisakiMakuX.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'pnlUnban3
         '
@@ -793,7 +789,6 @@ Partial Public Class FormMain
         Me.numUnban3W.Name = "numUnban3W"
         Me.numUnban3W.Size = New System.Drawing.Size(42, 19)
         Me.numUnban3W.TabIndex = 2
-        Me.numUnban3W.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numUnban3Y
         '
@@ -803,7 +798,6 @@ Partial Public Class FormMain
         Me.numUnban3Y.Name = "numUnban3Y"
         Me.numUnban3Y.Size = New System.Drawing.Size(42, 19)
         Me.numUnban3Y.TabIndex = 1
-        Me.numUnban3Y.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numUnban3H
         '
@@ -813,7 +807,6 @@ Partial Public Class FormMain
         Me.numUnban3H.Name = "numUnban3H"
         Me.numUnban3H.Size = New System.Drawing.Size(42, 19)
         Me.numUnban3H.TabIndex = 3
-        Me.numUnban3H.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numUnban3X
         '
@@ -823,7 +816,6 @@ Partial Public Class FormMain
         Me.numUnban3X.Name = "numUnban3X"
         Me.numUnban3X.Size = New System.Drawing.Size(42, 19)
         Me.numUnban3X.TabIndex = 0
-        Me.numUnban3X.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'pnlSyahyo
         '
@@ -844,7 +836,6 @@ Partial Public Class FormMain
         Me.numSyahyoW.Name = "numSyahyoW"
         Me.numSyahyoW.Size = New System.Drawing.Size(42, 19)
         Me.numSyahyoW.TabIndex = 2
-        Me.numSyahyoW.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numSyahyoY
         '
@@ -854,7 +845,6 @@ Partial Public Class FormMain
         Me.numSyahyoY.Name = "numSyahyoY"
         Me.numSyahyoY.Size = New System.Drawing.Size(42, 19)
         Me.numSyahyoY.TabIndex = 1
-        Me.numSyahyoY.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numSyahyoH
         '
@@ -864,7 +854,6 @@ Partial Public Class FormMain
         Me.numSyahyoH.Name = "numSyahyoH"
         Me.numSyahyoH.Size = New System.Drawing.Size(42, 19)
         Me.numSyahyoH.TabIndex = 3
-        Me.numSyahyoH.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numSyahyoX
         '
@@ -874,7 +863,6 @@ Partial Public Class FormMain
         Me.numSyahyoX.Name = "numSyahyoX"
         Me.numSyahyoX.Size = New System.Drawing.Size(42, 19)
         Me.numSyahyoX.TabIndex = 0
-        Me.numSyahyoX.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'pnlSyubetuFuda
         '
@@ -895,7 +883,6 @@ Partial Public Class FormMain
         Me.numSyubetuFudaW.Name = "numSyubetuFudaW"
         Me.numSyubetuFudaW.Size = New System.Drawing.Size(42, 19)
         Me.numSyubetuFudaW.TabIndex = 2
-        Me.numSyubetuFudaW.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numSyubetuFudaY
         '
@@ -905,7 +892,6 @@ Partial Public Class FormMain
         Me.numSyubetuFudaY.Name = "numSyubetuFudaY"
         Me.numSyubetuFudaY.Size = New System.Drawing.Size(42, 19)
         Me.numSyubetuFudaY.TabIndex = 1
-        Me.numSyubetuFudaY.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numSyubetuFudaH
         '
@@ -915,7 +901,6 @@ Partial Public Class FormMain
         Me.numSyubetuFudaH.Name = "numSyubetuFudaH"
         Me.numSyubetuFudaH.Size = New System.Drawing.Size(42, 19)
         Me.numSyubetuFudaH.TabIndex = 3
-        Me.numSyubetuFudaH.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numSyubetuFudaX
         '
@@ -925,7 +910,6 @@ Partial Public Class FormMain
         Me.numSyubetuFudaX.Name = "numSyubetuFudaX"
         Me.numSyubetuFudaX.Size = New System.Drawing.Size(42, 19)
         Me.numSyubetuFudaX.TabIndex = 0
-        Me.numSyubetuFudaX.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'pnlGousyaFuda
         '
@@ -946,7 +930,6 @@ Partial Public Class FormMain
         Me.numGousyaFudaW.Name = "numGousyaFudaW"
         Me.numGousyaFudaW.Size = New System.Drawing.Size(42, 19)
         Me.numGousyaFudaW.TabIndex = 2
-        Me.numGousyaFudaW.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numGousyaFudaY
         '
@@ -956,7 +939,6 @@ Partial Public Class FormMain
         Me.numGousyaFudaY.Name = "numGousyaFudaY"
         Me.numGousyaFudaY.Size = New System.Drawing.Size(42, 19)
         Me.numGousyaFudaY.TabIndex = 1
-        Me.numGousyaFudaY.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numGousyaFudaH
         '
@@ -966,7 +948,6 @@ Partial Public Class FormMain
         Me.numGousyaFudaH.Name = "numGousyaFudaH"
         Me.numGousyaFudaH.Size = New System.Drawing.Size(42, 19)
         Me.numGousyaFudaH.TabIndex = 3
-        Me.numGousyaFudaH.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numGousyaFudaX
         '
@@ -976,7 +957,6 @@ Partial Public Class FormMain
         Me.numGousyaFudaX.Name = "numGousyaFudaX"
         Me.numGousyaFudaX.Size = New System.Drawing.Size(42, 19)
         Me.numGousyaFudaX.TabIndex = 0
-        Me.numGousyaFudaX.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'pnlMakerPlate
         '
@@ -997,7 +977,6 @@ Partial Public Class FormMain
         Me.numMakerPlateW.Name = "numMakerPlateW"
         Me.numMakerPlateW.Size = New System.Drawing.Size(42, 19)
         Me.numMakerPlateW.TabIndex = 2
-        Me.numMakerPlateW.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numMakerPlateY
         '
@@ -1007,7 +986,6 @@ Partial Public Class FormMain
         Me.numMakerPlateY.Name = "numMakerPlateY"
         Me.numMakerPlateY.Size = New System.Drawing.Size(42, 19)
         Me.numMakerPlateY.TabIndex = 1
-        Me.numMakerPlateY.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numMakerPlateH
         '
@@ -1017,7 +995,6 @@ Partial Public Class FormMain
         Me.numMakerPlateH.Name = "numMakerPlateH"
         Me.numMakerPlateH.Size = New System.Drawing.Size(42, 19)
         Me.numMakerPlateH.TabIndex = 3
-        Me.numMakerPlateH.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numMakerPlateX
         '
@@ -1027,7 +1004,6 @@ Partial Public Class FormMain
         Me.numMakerPlateX.Name = "numMakerPlateX"
         Me.numMakerPlateX.Size = New System.Drawing.Size(42, 19)
         Me.numMakerPlateX.TabIndex = 0
-        Me.numMakerPlateX.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'pnlUnban2
         '
@@ -1048,7 +1024,6 @@ Partial Public Class FormMain
         Me.numUnban2W.Name = "numUnban2W"
         Me.numUnban2W.Size = New System.Drawing.Size(42, 19)
         Me.numUnban2W.TabIndex = 2
-        Me.numUnban2W.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numUnban2Y
         '
@@ -1058,7 +1033,6 @@ Partial Public Class FormMain
         Me.numUnban2Y.Name = "numUnban2Y"
         Me.numUnban2Y.Size = New System.Drawing.Size(42, 19)
         Me.numUnban2Y.TabIndex = 1
-        Me.numUnban2Y.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numUnban2H
         '
@@ -1068,7 +1042,6 @@ Partial Public Class FormMain
         Me.numUnban2H.Name = "numUnban2H"
         Me.numUnban2H.Size = New System.Drawing.Size(42, 19)
         Me.numUnban2H.TabIndex = 3
-        Me.numUnban2H.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numUnban2X
         '
@@ -1078,7 +1051,6 @@ Partial Public Class FormMain
         Me.numUnban2X.Name = "numUnban2X"
         Me.numUnban2X.Size = New System.Drawing.Size(42, 19)
         Me.numUnban2X.TabIndex = 0
-        Me.numUnban2X.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'pnlUnban1
         '
@@ -1099,7 +1071,6 @@ Partial Public Class FormMain
         Me.numUnban1W.Name = "numUnban1W"
         Me.numUnban1W.Size = New System.Drawing.Size(42, 19)
         Me.numUnban1W.TabIndex = 2
-        Me.numUnban1W.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numUnban1Y
         '
@@ -1109,7 +1080,6 @@ Partial Public Class FormMain
         Me.numUnban1Y.Name = "numUnban1Y"
         Me.numUnban1Y.Size = New System.Drawing.Size(42, 19)
         Me.numUnban1Y.TabIndex = 1
-        Me.numUnban1Y.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numUnban1H
         '
@@ -1119,7 +1089,6 @@ Partial Public Class FormMain
         Me.numUnban1H.Name = "numUnban1H"
         Me.numUnban1H.Size = New System.Drawing.Size(42, 19)
         Me.numUnban1H.TabIndex = 3
-        Me.numUnban1H.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numUnban1X
         '
@@ -1129,7 +1098,6 @@ Partial Public Class FormMain
         Me.numUnban1X.Name = "numUnban1X"
         Me.numUnban1X.Size = New System.Drawing.Size(42, 19)
         Me.numUnban1X.TabIndex = 0
-        Me.numUnban1X.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'pnlNoplateSbase
         '
@@ -1150,7 +1118,6 @@ Partial Public Class FormMain
         Me.numNoplateSbaseW.Name = "numNoplateSbaseW"
         Me.numNoplateSbaseW.Size = New System.Drawing.Size(42, 19)
         Me.numNoplateSbaseW.TabIndex = 2
-        Me.numNoplateSbaseW.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numNoplateSbaseY
         '
@@ -1160,7 +1127,6 @@ Partial Public Class FormMain
         Me.numNoplateSbaseY.Name = "numNoplateSbaseY"
         Me.numNoplateSbaseY.Size = New System.Drawing.Size(42, 19)
         Me.numNoplateSbaseY.TabIndex = 1
-        Me.numNoplateSbaseY.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numNoplateSbaseH
         '
@@ -1170,7 +1136,6 @@ Partial Public Class FormMain
         Me.numNoplateSbaseH.Name = "numNoplateSbaseH"
         Me.numNoplateSbaseH.Size = New System.Drawing.Size(42, 19)
         Me.numNoplateSbaseH.TabIndex = 3
-        Me.numNoplateSbaseH.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numNoplateSbaseX
         '
@@ -1180,7 +1145,6 @@ Partial Public Class FormMain
         Me.numNoplateSbaseX.Name = "numNoplateSbaseX"
         Me.numNoplateSbaseX.Size = New System.Drawing.Size(42, 19)
         Me.numNoplateSbaseX.TabIndex = 0
-        Me.numNoplateSbaseX.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'pnlNoplateFbase
         '
@@ -1201,7 +1165,6 @@ Partial Public Class FormMain
         Me.numNoplateFbaseW.Name = "numNoplateFbaseW"
         Me.numNoplateFbaseW.Size = New System.Drawing.Size(42, 19)
         Me.numNoplateFbaseW.TabIndex = 2
-        Me.numNoplateFbaseW.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numNoplateFbaseY
         '
@@ -1211,7 +1174,6 @@ Partial Public Class FormMain
         Me.numNoplateFbaseY.Name = "numNoplateFbaseY"
         Me.numNoplateFbaseY.Size = New System.Drawing.Size(42, 19)
         Me.numNoplateFbaseY.TabIndex = 1
-        Me.numNoplateFbaseY.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numNoplateFbaseH
         '
@@ -1221,7 +1183,6 @@ Partial Public Class FormMain
         Me.numNoplateFbaseH.Name = "numNoplateFbaseH"
         Me.numNoplateFbaseH.Size = New System.Drawing.Size(42, 19)
         Me.numNoplateFbaseH.TabIndex = 3
-        Me.numNoplateFbaseH.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numNoplateFbaseX
         '
@@ -1231,7 +1192,6 @@ Partial Public Class FormMain
         Me.numNoplateFbaseX.Name = "numNoplateFbaseX"
         Me.numNoplateFbaseX.Size = New System.Drawing.Size(42, 19)
         Me.numNoplateFbaseX.TabIndex = 0
-        Me.numNoplateFbaseX.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'pnlNoplateS
         '
@@ -1252,7 +1212,6 @@ Partial Public Class FormMain
         Me.numNoplateSW.Name = "numNoplateSW"
         Me.numNoplateSW.Size = New System.Drawing.Size(42, 19)
         Me.numNoplateSW.TabIndex = 2
-        Me.numNoplateSW.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numNoplateSY
         '
@@ -1262,7 +1221,6 @@ Partial Public Class FormMain
         Me.numNoplateSY.Name = "numNoplateSY"
         Me.numNoplateSY.Size = New System.Drawing.Size(42, 19)
         Me.numNoplateSY.TabIndex = 1
-        Me.numNoplateSY.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numNoplateSH
         '
@@ -1272,7 +1230,6 @@ Partial Public Class FormMain
         Me.numNoplateSH.Name = "numNoplateSH"
         Me.numNoplateSH.Size = New System.Drawing.Size(42, 19)
         Me.numNoplateSH.TabIndex = 3
-        Me.numNoplateSH.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numNoplateSX
         '
@@ -1282,7 +1239,6 @@ Partial Public Class FormMain
         Me.numNoplateSX.Name = "numNoplateSX"
         Me.numNoplateSX.Size = New System.Drawing.Size(42, 19)
         Me.numNoplateSX.TabIndex = 0
-        Me.numNoplateSX.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'pnlHeadMark
         '
@@ -1303,7 +1259,6 @@ Partial Public Class FormMain
         Me.numHeadMarkW.Name = "numHeadMarkW"
         Me.numHeadMarkW.Size = New System.Drawing.Size(42, 19)
         Me.numHeadMarkW.TabIndex = 2
-        Me.numHeadMarkW.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numHeadMarkY
         '
@@ -1313,7 +1268,6 @@ Partial Public Class FormMain
         Me.numHeadMarkY.Name = "numHeadMarkY"
         Me.numHeadMarkY.Size = New System.Drawing.Size(42, 19)
         Me.numHeadMarkY.TabIndex = 1
-        Me.numHeadMarkY.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numHeadMarkH
         '
@@ -1323,7 +1277,6 @@ Partial Public Class FormMain
         Me.numHeadMarkH.Name = "numHeadMarkH"
         Me.numHeadMarkH.Size = New System.Drawing.Size(42, 19)
         Me.numHeadMarkH.TabIndex = 3
-        Me.numHeadMarkH.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numHeadMarkX
         '
@@ -1333,7 +1286,6 @@ Partial Public Class FormMain
         Me.numHeadMarkX.Name = "numHeadMarkX"
         Me.numHeadMarkX.Size = New System.Drawing.Size(42, 19)
         Me.numHeadMarkX.TabIndex = 0
-        Me.numHeadMarkX.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'pnlKumeiFuda
         '
@@ -1354,7 +1306,6 @@ Partial Public Class FormMain
         Me.numKumeiFudaW.Name = "numKumeiFudaW"
         Me.numKumeiFudaW.Size = New System.Drawing.Size(42, 19)
         Me.numKumeiFudaW.TabIndex = 2
-        Me.numKumeiFudaW.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numKumeiFudaY
         '
@@ -1364,7 +1315,6 @@ Partial Public Class FormMain
         Me.numKumeiFudaY.Name = "numKumeiFudaY"
         Me.numKumeiFudaY.Size = New System.Drawing.Size(42, 19)
         Me.numKumeiFudaY.TabIndex = 1
-        Me.numKumeiFudaY.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numKumeiFudaH
         '
@@ -1374,7 +1324,6 @@ Partial Public Class FormMain
         Me.numKumeiFudaH.Name = "numKumeiFudaH"
         Me.numKumeiFudaH.Size = New System.Drawing.Size(42, 19)
         Me.numKumeiFudaH.TabIndex = 3
-        Me.numKumeiFudaH.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numKumeiFudaX
         '
@@ -1384,7 +1333,6 @@ Partial Public Class FormMain
         Me.numKumeiFudaX.Name = "numKumeiFudaX"
         Me.numKumeiFudaX.Size = New System.Drawing.Size(42, 19)
         Me.numKumeiFudaX.TabIndex = 0
-        Me.numKumeiFudaX.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'pnlNoplateF
         '
@@ -1405,7 +1353,6 @@ Partial Public Class FormMain
         Me.numNoplateFW.Name = "numNoplateFW"
         Me.numNoplateFW.Size = New System.Drawing.Size(42, 19)
         Me.numNoplateFW.TabIndex = 2
-        Me.numNoplateFW.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numNoplateFY
         '
@@ -1415,7 +1362,6 @@ Partial Public Class FormMain
         Me.numNoplateFY.Name = "numNoplateFY"
         Me.numNoplateFY.Size = New System.Drawing.Size(42, 19)
         Me.numNoplateFY.TabIndex = 1
-        Me.numNoplateFY.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numNoplateFH
         '
@@ -1425,7 +1371,6 @@ Partial Public Class FormMain
         Me.numNoplateFH.Name = "numNoplateFH"
         Me.numNoplateFH.Size = New System.Drawing.Size(42, 19)
         Me.numNoplateFH.TabIndex = 3
-        Me.numNoplateFH.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numNoplateFX
         '
@@ -1435,7 +1380,6 @@ Partial Public Class FormMain
         Me.numNoplateFX.Name = "numNoplateFX"
         Me.numNoplateFX.Size = New System.Drawing.Size(42, 19)
         Me.numNoplateFX.TabIndex = 0
-        Me.numNoplateFX.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'pnlHoukoumaku
         '
@@ -1456,7 +1400,6 @@ Partial Public Class FormMain
         Me.numHoukouMakuW.Name = "numHoukouMakuW"
         Me.numHoukouMakuW.Size = New System.Drawing.Size(42, 19)
         Me.numHoukouMakuW.TabIndex = 2
-        Me.numHoukouMakuW.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numHoukouMakuY
         '
@@ -1466,7 +1409,6 @@ Partial Public Class FormMain
         Me.numHoukouMakuY.Name = "numHoukouMakuY"
         Me.numHoukouMakuY.Size = New System.Drawing.Size(42, 19)
         Me.numHoukouMakuY.TabIndex = 1
-        Me.numHoukouMakuY.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numHoukouMakuH
         '
@@ -1476,7 +1418,6 @@ Partial Public Class FormMain
         Me.numHoukouMakuH.Name = "numHoukouMakuH"
         Me.numHoukouMakuH.Size = New System.Drawing.Size(42, 19)
         Me.numHoukouMakuH.TabIndex = 3
-        Me.numHoukouMakuH.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numHoukouMakuX
         '
@@ -1486,7 +1427,6 @@ Partial Public Class FormMain
         Me.numHoukouMakuX.Name = "numHoukouMakuX"
         Me.numHoukouMakuX.Size = New System.Drawing.Size(42, 19)
         Me.numHoukouMakuX.TabIndex = 0
-        Me.numHoukouMakuX.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numNoStringSY
         '
@@ -1496,7 +1436,6 @@ Partial Public Class FormMain
         Me.numNoStringSY.Name = "numNoStringSY"
         Me.numNoStringSY.Size = New System.Drawing.Size(42, 20)
         Me.numNoStringSY.TabIndex = 6
-        Me.numNoStringSY.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numNoStringFY
         '
@@ -1506,7 +1445,6 @@ Partial Public Class FormMain
         Me.numNoStringFY.Name = "numNoStringFY"
         Me.numNoStringFY.Size = New System.Drawing.Size(42, 20)
         Me.numNoStringFY.TabIndex = 3
-        Me.numNoStringFY.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numNoStringSX
         '
@@ -1516,7 +1454,6 @@ Partial Public Class FormMain
         Me.numNoStringSX.Name = "numNoStringSX"
         Me.numNoStringSX.Size = New System.Drawing.Size(42, 20)
         Me.numNoStringSX.TabIndex = 5
-        Me.numNoStringSX.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'numNoStringFX
         '
@@ -1526,7 +1463,6 @@ Partial Public Class FormMain
         Me.numNoStringFX.Name = "numNoStringFX"
         Me.numNoStringFX.Size = New System.Drawing.Size(42, 20)
         Me.numNoStringFX.TabIndex = 2
-        Me.numNoStringFX.UpDownAlign = System.Windows.Forms.LeftRightAlignment.Left
         '
         'btnNoplateSClr
         '
