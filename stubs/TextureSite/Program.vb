@@ -20,7 +20,7 @@ Module Program
                 Dim file = IO.Path.Combine(root, Uri.UnescapeDataString(path).TrimStart("/"c))
                 Dim body = If(IO.File.Exists(file), IO.File.ReadAllBytes(file), Text.Encoding.ASCII.GetBytes("not found"))
                 Dim status = If(IO.File.Exists(file), "200 OK", "404 Not Found")
-                Dim head = Text.Encoding.ASCII.GetBytes("HTTP/1.1 " & status & vbCrLf & "Content-Length: " & body.Length & vbCrLf & "Connection: close" & vbCrLf & vbCrLf)
+                Dim head = Text.Encoding.ASCII.GetBytes("HTTP/1.0 " & status & vbCrLf & "Content-Length: " & body.Length & vbCrLf & vbCrLf)
                 stream.Write(head, 0, head.Length)
                 stream.Write(body, 0, body.Length)
                 Console.WriteLine(status & " " & path)

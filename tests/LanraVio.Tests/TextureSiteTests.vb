@@ -30,10 +30,6 @@ Public Class TextureSiteTests
         End Try
     End Sub
 
-    Friend Shared Function Vehicle(main As FormMain, name As String) As TreeNode
-        Return main.TreeView.Nodes.Cast(Of TreeNode).SelectMany(Function(g) g.Nodes.Cast(Of TreeNode)).First(Function(n) n.Text = name)
-    End Function
-
     Private Shared Sub AssertWhite128(picture As PictureBox)
         Assert.Equal(New Size(128, 128), picture.Image.Size)
         Assert.Equal(Color.White.ToArgb(), CType(picture.Image, Bitmap).GetPixel(64, 64).ToArgb())
@@ -43,7 +39,7 @@ Public Class TextureSiteTests
     Public Sub SelectingAVehicleLoadsItsBaseAndSampleFromThePartsFolder()
         Ui.Run(Sub()
                    Dim main = Ui.StartMain()
-                   main.TreeView.SelectedNode = Vehicle(main, "クハ103")
+                   main.TreeView.SelectedNode = Ui.Vehicle(main, "クハ103")
                    Assert.Equal("クハ103", main.lblBaseName.Text)
                    Assert.Equal("kuha103.png", main.lblBaseFile.Text)
                    AssertWhite128(main.picBaseFile)
@@ -58,7 +54,7 @@ Public Class TextureSiteTests
         KeepingData(Sub() Ui.Run(Sub()
                                      Dim main = Ui.StartMain()
                                      Assert.True(main.chkFileNGMsg.Checked)
-                                     main.TreeView.SelectedNode = Vehicle(main, "キハ181")
+                                     main.TreeView.SelectedNode = Ui.Vehicle(main, "キハ181")
                                      Assert.True(File.Exists(Path.Combine(BaseFolder, "kiha181.png")))
                                      Assert.True(File.Exists(Path.Combine(BaseFolder, "kiha181_tsmp.png")))
                                      AssertWhite128(main.picBaseFile)
@@ -74,7 +70,7 @@ Public Class TextureSiteTests
                                      Dim main = Ui.StartMain()
                                      main.chkFileNGMsg.Checked = False
                                      Ui.Answer(DialogResult.OK)
-                                     main.TreeView.SelectedNode = Vehicle(main, "キハ181")
+                                     main.TreeView.SelectedNode = Ui.Vehicle(main, "キハ181")
                                      Assert.StartsWith("ベースファイルが見つかりません。", Ui.Messages.Single())
                                      Assert.Contains(Path.Combine(BaseFolder, "kiha181.png"), Ui.Messages.Single())
                                      Assert.False(File.Exists(Path.Combine(BaseFolder, "kiha181.png")))

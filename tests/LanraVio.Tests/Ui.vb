@@ -47,6 +47,10 @@ Friend Module Ui
                           Catch ex As Exception
                               failure = ex
                           Finally
+                              ' libgdiplus is not safe against finalizers freeing fonts and images
+                              ' beside the UI thread: they are run here, while the UI thread waits.
+                              GC.Collect()
+                              GC.WaitForPendingFinalizers()
                               For Each t In mTimers
                                   t.Dispose()
                               Next
@@ -108,15 +112,73 @@ Friend Module Ui
     End Sub
 
     ''' <summary>
-    ''' Starts the program afresh: the main window's default instance is disposed and a new one is
-    ''' shown, which reads XMLDB and the settings file (deleted first unless kept).
+    ''' Starts the program afresh: the main window's default instance is disposed (and its fonts and
+    ''' images finalized, see Run) and a new one is shown, which reads XMLDB and the settings file
+    ''' (deleted first unless kept).
     ''' </summary>
     Friend Function StartMain(Optional keepSettings As Boolean = False) As FormMain
         Global.LanraVio.My.MyProject.Forms.FormMain = Nothing
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
         If Not keepSettings Then IO.File.Delete(IO.Path.Combine(Application.StartupPath, "XMLDB", "AppSetting.xml"))
         Dim main = Global.LanraVio.My.MyProject.Forms.FormMain
         main.Show()
         Return main
+    End Function
+
+    ''' <summary>Writes a solid-colour PNG of the given size into a temporary folder.</summary>
+    Friend Function Png(colour As Color, width As Integer, height As Integer, Optional name As String = Nothing) As String
+        Static folder As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "lanravio-tests-" & Process.GetCurrentProcess().Id)).FullName
+        Dim file = IO.Path.Combine(folder, If(name, Guid.NewGuid().ToString("N") & ".png"))
+        Using bmp As New Bitmap(width, height), g = Graphics.FromImage(bmp)
+            g.Clear(colour)
+            bmp.Save(file, Imaging.ImageFormat.Png)
+        End Using
+        Return file
+    End Function
+
+    ''' <summary>Drops the file on the control, as the user's drag and drop does.</summary>
+    Friend Sub Drop(target As Control, file As String)
+        Raise(target, "OnDragDrop", FileDrag(file))
+    End Sub
+
+    ''' <summary>The effect the control offers when the file is dragged over it.</summary>
+    Friend Function DragEffect(target As Control, file As String) As DragDropEffects
+        Dim e = FileDrag(file)
+        Raise(target, "OnDragEnter", e)
+        Return e.Effect
+    End Function
+
+    Friend Function PixelOf(image As Image, x As Integer, y As Integer) As Integer
+        Return CType(image, Bitmap).GetPixel(x, y).ToArgb()
+    End Function
+
+    Private Function FileDrag(file As String) As DragEventArgs
+        Return New DragEventArgs(New DataObject(DataFormats.FileDrop, New String() {file}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.None)
+    End Function
+
+    ''' <summary>The tree node of a vehicle, in either tree view.</summary>
+    Friend Function Vehicle(main As FormMain, name As String) As TreeNode
+        Return main.TreeView.Nodes.Cast(Of TreeNode).SelectMany(Function(g) g.Nodes.Cast(Of TreeNode)).First(Function(n) n.Text.EndsWith(name))
+    End Function
+
+    ''' <summary>Fills the file name into a save dialog and presses its Save button.</summary>
+    Friend Sub SaveAs(dlg As Form, file As String)
+        Dim owner = OwnerOf(dlg)
+        CType(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(owner), ComboBox).Text = file
+        CType(GetType(FileDialog).GetField("openSaveButton", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(owner), Button).PerformClick()
+    End Sub
+
+    ''' <summary>Chooses the folder in a folder dialog and presses its OK button.</summary>
+    Friend Sub ChooseFolder(dlg As Form, folder As String)
+        Dim owner = CType(OwnerOf(dlg), FolderBrowserDialog)
+        owner.SelectedPath = folder
+        CType(GetType(FolderBrowserDialog).GetField("okButton", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(owner), Button).PerformClick()
+    End Sub
+
+    ''' <summary>A new empty temporary folder.</summary>
+    Friend Function NewFolder() As String
+        Return IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "lanravio-tests-" & Guid.NewGuid().ToString("N"))).FullName
     End Function
 
     Private Function NewTimer(interval As Integer, tick As Action) As Windows.Forms.Timer
