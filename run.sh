@@ -21,7 +21,7 @@ case "${1:-}" in
     cp "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net48/* "$out"
     cd "$out"
     set +e
-    xvfb-run -a mono xunit.console.exe LanraVio.Tests.dll -parallel none -noshadow | tee xunit.log
+    timeout 1200 xvfb-run -a mono xunit.console.exe LanraVio.Tests.dll -parallel none -noshadow | tee xunit.log
     rc=${PIPESTATUS[0]}
     set -e
     tr -d '\r' < xunit.log | sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/\1 \2 \3 \4/p' |

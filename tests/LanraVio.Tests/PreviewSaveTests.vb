@@ -33,20 +33,22 @@ Public Class PreviewSaveTests
 
     <Fact>
     Public Sub SaveWritesThePreviewAsPngOrBmpFromTheSaveFolder()
-        Dim folder = Ui.NewFolder()
-        Dim start As String = Nothing
+        ' Each save goes to an empty folder: Mono's file dialog deadlocks when it is closed while it
+        ' still makes thumbnails of the images in its folder.
+        Dim folders = {Ui.NewFolder(), Ui.NewFolder()}
+        Dim files = {Path.Combine(folders(0), "car.png"), Path.Combine(folders(1), "car.bmp")}
+        Dim starts As New List(Of String)
         Ui.Run(Sub()
                    Dim m = Composed()
-                   m.mstrSaveDir = folder
-                   Ui.Expect(Sub(dlg)
-                                 start = CType(Ui.OwnerOf(dlg), SaveFileDialog).InitialDirectory
-                                 Ui.SaveAs(dlg, Path.Combine(folder, "car.png"))
-                             End Sub)
-                   m.btnSave.PerformClick()
-                   Ui.Expect(Sub(dlg) Ui.SaveAs(dlg, Path.Combine(folder, "car.bmp")))
-                   m.MenusFileNsave.PerformClick()
-                   For Each name In {"car.png", "car.bmp"}
-                       Using saved As New Bitmap(Path.Combine(folder, name))
+                   For i = 0 To 1
+                       m.mstrSaveDir = folders(i)
+                       Dim file = files(i)
+                       Ui.Expect(Sub(dlg)
+                                     starts.Add(CType(Ui.OwnerOf(dlg), SaveFileDialog).InitialDirectory)
+                                     Ui.SaveAs(dlg, file)
+                                 End Sub)
+                       If i = 0 Then m.btnSave.PerformClick() Else m.MenusFileNsave.PerformClick()
+                       Using saved As New Bitmap(file)
                            Assert.Equal(m.picPreview.Image.Size, saved.Size)
                            For Each xy In {New Point(100, 100), New Point(20, 11), New Point(10, 44), New Point(30, 44)}
                                Assert.Equal(Ui.PixelOf(m.picPreview.Image, xy.X, xy.Y), saved.GetPixel(xy.X, xy.Y).ToArgb())
@@ -54,9 +56,9 @@ Public Class PreviewSaveTests
                        End Using
                    Next
                End Sub)
-        Assert.Equal(folder, start)
-        Assert.Equal({&H89, &H50}, File.ReadAllBytes(Path.Combine(folder, "car.png")).Take(2).Select(Function(b) CInt(b)))
-        Assert.Equal("BM", Text.Encoding.ASCII.GetString(File.ReadAllBytes(Path.Combine(folder, "car.bmp")), 0, 2))
+        Assert.Equal(folders, starts)
+        Assert.Equal({&H89, &H50}, File.ReadAllBytes(files(0)).Take(2).Select(Function(b) CInt(b)))
+        Assert.Equal("BM", Text.Encoding.ASCII.GetString(File.ReadAllBytes(files(1)), 0, 2))
     End Sub
 
     <Fact>

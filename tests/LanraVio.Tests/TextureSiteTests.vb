@@ -79,16 +79,22 @@ Public Class TextureSiteTests
                                  End Sub), siteTables:=True)
     End Sub
 
+    ''' <summary>Starts the program and runs Tools > 最新座標取得, with OK to its question and its result.</summary>
+    Private Shared Function Refreshed() As FormMain
+        Dim main = Ui.StartMain()
+        Ui.Answer(DialogResult.OK)
+        Ui.Answer(DialogResult.OK)
+        main.MenusToolGetNewPoint.PerformClick()
+        Return main
+    End Function
+
     <Fact>
     Public Sub LatestCoordinatesReplaceTheTablesKeepBackupsAndRebuildTheTree()
         Site.Up()
         KeepingData(Sub()
                         Dim oldParts = File.ReadAllBytes(Path.Combine(XmlDb, "Parts.xml"))
                         Ui.Run(Sub()
-                                   Dim main = Ui.StartMain()
-                                   Ui.Answer(DialogResult.OK)
-                                   Ui.Answer(DialogResult.OK)
-                                   main.MenusToolGetNewPoint.PerformClick()
+                                   Dim main = Refreshed()
                                    Assert.Equal("取得完了しました。", Ui.Messages(1))
                                    Assert.Equal(3, main.TreeView.Nodes.Count)
                                    Assert.Equal("第3集 追加車両", main.TreeView.Nodes(2).Text)
@@ -110,10 +116,7 @@ Public Class TextureSiteTests
         KeepingData(Sub()
                         Dim oldParts = File.ReadAllBytes(Path.Combine(XmlDb, "Parts.xml"))
                         Ui.Run(Sub()
-                                   Dim main = Ui.StartMain()
-                                   Ui.Answer(DialogResult.OK)
-                                   Ui.Answer(DialogResult.OK)
-                                   main.MenusToolGetNewPoint.PerformClick()
+                                   Dim main = Refreshed()
                                    Assert.Equal("接続できないか、Parts.xml が見つかりません。", Ui.Messages(1))
                                    Assert.Equal(2, main.TreeView.Nodes.Count)
                                    Assert.True(main.Enabled)
