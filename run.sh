@@ -35,7 +35,8 @@ case "${1:-}" in
     dotnet build stubs/TextureSite -nologo -v q
     # the texture site's stand-in; the program's downloads reach it through http_proxy
     mono stubs/TextureSite/bin/Debug/net48/TextureSite.exe "${SITE_PORT:-8123}" &
-    trap 'kill $!' EXIT
+    site=$!
+    trap 'kill $site' EXIT
     export http_proxy="http://127.0.0.1:${SITE_PORT:-8123}"
     cd src/bin/Debug/net48
     if [ -z "${DISPLAY:-}" ]; then xvfb-run -a -s "-screen 0 1280x1024x24" mono LanraVio.exe; else mono LanraVio.exe; fi
