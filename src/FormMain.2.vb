@@ -292,7 +292,7 @@ Partial Public Class FormMain
     '保存
     Private Sub MenusFileNsave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenusFileNsave.Click
         Try
-            If btnSave.Enabled Then Call subSaveFile()
+            If btnSave.Enabled Then Call btnSave_Click(Nothing, Nothing)
         Catch xexc As Exception
             Call subErrMsgShow(xexc.Message, Reflection.MethodBase.GetCurrentMethod.DeclaringType.ToString, Reflection.MethodBase.GetCurrentMethod.Name)
         End Try

@@ -26,7 +26,7 @@ Public Class PreviewSaveTests
                    Assert.Equal(Color.Lime.ToArgb(), Ui.PixelOf(p, 10, 44))
                    Assert.Equal(Color.Blue.ToArgb(), Ui.PixelOf(p, 30, 44))
                    m.btnHoukoumaku.PerformClick()
-                   m.MenusFilePreview.PerformClick()
+                   Ui.Key(m, Keys.F2)
                    Assert.Equal(Color.White.ToArgb(), Ui.PixelOf(m.picPreview.Image, 20, 11))
                End Sub)
     End Sub
@@ -47,7 +47,8 @@ Public Class PreviewSaveTests
                                      starts.Add(CType(Ui.OwnerOf(dlg), SaveFileDialog).InitialDirectory)
                                      Ui.SaveAs(dlg, file)
                                  End Sub)
-                       If i = 0 Then m.btnSave.PerformClick() Else m.MenusFileNsave.PerformClick()
+                       ' File > 名前を付けて保存 (Ctrl+S) before any preview, then the button
+                       If i = 0 Then Ui.Key(m, Keys.Control Or Keys.S) Else m.btnSave.PerformClick()
                        Using saved As New Bitmap(file)
                            Assert.Equal(m.picPreview.Image.Size, saved.Size)
                            For Each xy In {New Point(100, 100), New Point(20, 11), New Point(10, 44), New Point(30, 44)}

@@ -181,6 +181,11 @@ Friend Module Ui
         Return IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "lanravio-tests-" & Guid.NewGuid().ToString("N"))).FullName
     End Function
 
+    ''' <summary>Presses a shortcut key in the form, as the keyboard does.</summary>
+    Friend Sub Key(form As Form, keys As Keys)
+        Raise(form, "ProcessCmdKey", Message.Create(form.Handle, &H100, CType(keys, IntPtr), IntPtr.Zero), keys)
+    End Sub
+
     Private Function NewTimer(interval As Integer, tick As Action) As Windows.Forms.Timer
         NewTimer = New Windows.Forms.Timer With {.Interval = interval}
         AddHandler NewTimer.Tick, Sub() tick()
