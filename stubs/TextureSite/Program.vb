@@ -18,8 +18,9 @@ Module Program
                 If requestLine Is Nothing Then Continue Do
                 Dim path = New Uri(New Uri("http://localhost/"), requestLine.Split(" "c)(1)).AbsolutePath
                 Dim file = IO.Path.Combine(root, Uri.UnescapeDataString(path).TrimStart("/"c))
-                Dim body = If(IO.File.Exists(file), IO.File.ReadAllBytes(file), Text.Encoding.ASCII.GetBytes("not found"))
-                Dim status = If(IO.File.Exists(file), "200 OK", "404 Not Found")
+                Dim found = IO.File.Exists(file)
+                Dim body = If(found, IO.File.ReadAllBytes(file), Text.Encoding.ASCII.GetBytes("not found"))
+                Dim status = If(found, "200 OK", "404 Not Found")
                 Dim head = Text.Encoding.ASCII.GetBytes("HTTP/1.0 " & status & vbCrLf & "Content-Length: " & body.Length & vbCrLf & vbCrLf)
                 stream.Write(head, 0, head.Length)
                 stream.Write(body, 0, body.Length)

@@ -1,17 +1,13 @@
 Imports System.Reflection
 
 Public Class StartTests
-    Private Shared Function Texts(nodes As TreeNodeCollection) As String()
-        Return nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray()
-    End Function
-
     <Fact>
     Public Sub StartReadsTheTablesAndGroupsVehiclesByGou()
         Ui.Run(Sub()
                    Dim main = Ui.StartMain()
-                   Assert.Equal(New String() {"第1集 通勤形", "第2集 特急・急行形"}, Texts(main.TreeView.Nodes))
-                   Assert.Equal(New String() {"クハ103", "キハ40"}, Texts(main.TreeView.Nodes(0).Nodes))
-                   Assert.Equal(New String() {"クハ481"}, Texts(main.TreeView.Nodes(1).Nodes))
+                   Assert.Equal(New String() {"第1集 通勤形", "第2集 特急・急行形"}, Ui.Texts(main.TreeView.Nodes))
+                   Assert.Equal(New String() {"クハ103", "キハ40"}, Ui.Texts(main.TreeView.Nodes(0).Nodes))
+                   Assert.Equal(New String() {"クハ481"}, Ui.Texts(main.TreeView.Nodes(1).Nodes))
                    Assert.True(main.radSelGou.Checked)
                    Assert.True(main.radSize128.Checked)
                    Assert.True(main.chkFileNGMsg.Checked)
@@ -25,9 +21,9 @@ Public Class StartTests
         Ui.Run(Sub()
                    Dim main = Ui.StartMain()
                    main.radSelKind.Checked = True
-                   Assert.Equal(New String() {"電車", "気動車"}, Texts(main.TreeView.Nodes))
-                   Assert.Equal(New String() {"1 クハ103", "2 クハ481"}, Texts(main.TreeView.Nodes(0).Nodes))
-                   Assert.Equal(New String() {"1 キハ40"}, Texts(main.TreeView.Nodes(1).Nodes))
+                   Assert.Equal(New String() {"電車", "気動車"}, Ui.Texts(main.TreeView.Nodes))
+                   Assert.Equal(New String() {"1 クハ103", "2 クハ481"}, Ui.Texts(main.TreeView.Nodes(0).Nodes))
+                   Assert.Equal(New String() {"1 キハ40"}, Ui.Texts(main.TreeView.Nodes(1).Nodes))
                End Sub)
     End Sub
 

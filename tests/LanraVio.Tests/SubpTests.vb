@@ -2,10 +2,6 @@ Imports System.IO
 
 ''' <summary>The sub-part editor (FormSubp): opening, sub-part choice, digits, preview, save, transfer.</summary>
 Public Class SubpTests
-    Private Shared Function Names(f As FormSubp) As String()
-        Return f.STreeView.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray()
-    End Function
-
     Private Shared Function Slots(f As FormSubp) As Label()
         Return {f.lblNo1, f.lblNo2, f.lblNo3, f.lblNo4, f.lblNo5, f.lblNo6}
     End Function
@@ -17,7 +13,7 @@ Public Class SubpTests
                    m.TreeView.SelectedNode = Ui.Vehicle(m, "クハ103")
                    Ui.Expect(Sub(dlg)
                                  Dim f = CType(dlg, FormSubp)
-                                 Assert.Equal({"運行番号 2桁", "運行番号 3桁"}, Names(f))
+                                 Assert.Equal({"運行番号 2桁", "運行番号 3桁"}, Ui.Texts(f.STreeView.Nodes))
                                  Assert.True(f.btnRetBangou.Enabled)
                                  f.btnRet.PerformClick()
                              End Sub)
@@ -25,7 +21,7 @@ Public Class SubpTests
                    m.TreeView.SelectedNode = Ui.Vehicle(m, "クハ481")
                    Ui.Expect(Sub(dlg)
                                  Dim f = CType(dlg, FormSubp)
-                                 Assert.Equal({"運行番号 2桁", "編成番号 4桁"}, Names(f))
+                                 Assert.Equal({"運行番号 2桁", "編成番号 4桁"}, Ui.Texts(f.STreeView.Nodes))
                                  f.STreeView.SelectedNode = f.STreeView.Nodes(1)
                                  f.btnRet.PerformClick()
                              End Sub)

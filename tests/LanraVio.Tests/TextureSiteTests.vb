@@ -32,7 +32,7 @@ Public Class TextureSiteTests
 
     Private Shared Sub AssertWhite128(picture As PictureBox)
         Assert.Equal(New Size(128, 128), picture.Image.Size)
-        Assert.Equal(Color.White.ToArgb(), CType(picture.Image, Bitmap).GetPixel(64, 64).ToArgb())
+        Assert.Equal(Color.White.ToArgb(), Ui.PixelOf(picture.Image, 64, 64))
     End Sub
 
     <Fact>

@@ -186,6 +186,11 @@ Friend Module Ui
         Raise(form, "ProcessCmdKey", Message.Create(form.Handle, &H100, CType(keys, IntPtr), IntPtr.Zero), keys)
     End Sub
 
+    ''' <summary>The texts of tree nodes, in order.</summary>
+    Friend Function Texts(nodes As TreeNodeCollection) As String()
+        Return nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray()
+    End Function
+
     Private Function NewTimer(interval As Integer, tick As Action) As Windows.Forms.Timer
         NewTimer = New Windows.Forms.Timer With {.Interval = interval}
         AddHandler NewTimer.Tick, Sub() tick()
