@@ -464,7 +464,7 @@ Partial Public Class FormMain
                             "右上リンクよりベースファイルをダウンロードし上記パスへ格納して下さい。", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
                 Catch ex As Exception
-
+                    subErrMsgShow(ex.Message, System.Reflection.MethodBase.GetCurrentMethod().DeclaringType.ToString, System.Reflection.MethodBase.GetCurrentMethod().Name)
                 Finally
                     ' This runs even when no download took place, so the form is always enabled
                     ' again after each load attempt.

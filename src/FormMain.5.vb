@@ -153,6 +153,7 @@ Partial Public Class FormMain
                                 picSampleFile.Load(sampleFile)
                             Catch ex As Exception
                                 'baseの読み込みだけでいい場合はなにもしない
+                                If picSampleFile.Image IsNot Nothing Then picSampleFile.Image.Dispose()
                                 picSampleFile.Image = DirectCast(picSampleFile.ErrorImage.Clone(), Image)
                             End Try
 
@@ -461,6 +462,7 @@ Partial Public Class FormMain
 
             ' The editor is modal, so it must be closed before this form responds again.
             fsp.ShowDialog()
+            fsp.Dispose()
 
         Catch exExit As Exception
             subErrMsgShow(exExit.Message, _

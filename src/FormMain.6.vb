@@ -105,6 +105,7 @@ Partial Public Class FormMain
 			If Not (mbtmNoFBack Is Nothing) Then
 				' The clone gives the picture box an image independent of the snapshot disposed
 				' next.
+				If Not (Me.picNoplateF.Image Is Nothing) Then Me.picNoplateF.Image.Dispose()
 				Me.picNoplateF.Image =CType(mbtmNoFBack.Clone , Image)
 				mbtmNoFBack.Dispose()
 				mbtmNoFBack = Nothing
@@ -121,6 +122,7 @@ Partial Public Class FormMain
 	Private Sub btnNoplateSundo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNoplateSundo.Click
 		Try
 			If Not (mbtmNoSBack Is Nothing) Then
+				If Not (Me.picNoplateS.Image Is Nothing) Then Me.picNoplateS.Image.Dispose()
 				Me.picNoplateS.Image =CType(mbtmNoSBack.Clone , Image)
 				mbtmNoSBack.Dispose()
 				mbtmNoSBack = Nothing

@@ -34,6 +34,7 @@ Partial Public Class FormMain
 
             ' Clone so the saved copy, not the image the picture box still shows, is what Finally
             ' disposes.
+            mcurBmpPreview.Dispose()
             mcurBmpPreview = CType(picPreview.Image.Clone, Bitmap)
 
             Dim bolBmp As Boolean = True

@@ -513,7 +513,7 @@ Public Class FormSubp
                 Ktei.Y = mNo1(1) * intZoomRate
                 Ktei.Width = mNo1(2) * intZoomRate
                 Ktei.Height = mNo1(3) * intZoomRate
-                gBeans.DrawImage(picNo1.Image, Ktei)
+                gBeans.DrawImage(picNo1.Image, Ktei, 0, 0, picNo1.Image.Width, picNo1.Image.Height, GraphicsUnit.Pixel, ia)
             End If
             ''---------------------------------------------------------------------
             '' No2
@@ -523,7 +523,7 @@ Public Class FormSubp
                 Ktei.Y = mNo2(1) * intZoomRate
                 Ktei.Width = mNo2(2) * intZoomRate
                 Ktei.Height = mNo2(3) * intZoomRate
-                gBeans.DrawImage(picNo2.Image, Ktei)
+                gBeans.DrawImage(picNo2.Image, Ktei, 0, 0, picNo2.Image.Width, picNo2.Image.Height, GraphicsUnit.Pixel, ia)
             End If
             ''---------------------------------------------------------------------
             '' No3
@@ -533,7 +533,7 @@ Public Class FormSubp
                 Ktei.Y = mNo3(1) * intZoomRate
                 Ktei.Width = mNo3(2) * intZoomRate
                 Ktei.Height = mNo3(3) * intZoomRate
-                gBeans.DrawImage(picNo3.Image, Ktei)
+                gBeans.DrawImage(picNo3.Image, Ktei, 0, 0, picNo3.Image.Width, picNo3.Image.Height, GraphicsUnit.Pixel, ia)
             End If
             ''---------------------------------------------------------------------
             '' No4
@@ -543,7 +543,7 @@ Public Class FormSubp
                 Ktei.Y = mNo4(1) * intZoomRate
                 Ktei.Width = mNo4(2) * intZoomRate
                 Ktei.Height = mNo4(3) * intZoomRate
-                gBeans.DrawImage(picNo4.Image, Ktei)
+                gBeans.DrawImage(picNo4.Image, Ktei, 0, 0, picNo4.Image.Width, picNo4.Image.Height, GraphicsUnit.Pixel, ia)
             End If
             ''---------------------------------------------------------------------
             '' No5
@@ -553,7 +553,7 @@ Public Class FormSubp
                 Ktei.Y = mNo5(1) * intZoomRate
                 Ktei.Width = mNo5(2) * intZoomRate
                 Ktei.Height = mNo5(3) * intZoomRate
-                gBeans.DrawImage(picNo5.Image, Ktei)
+                gBeans.DrawImage(picNo5.Image, Ktei, 0, 0, picNo5.Image.Width, picNo5.Image.Height, GraphicsUnit.Pixel, ia)
             End If
             ''---------------------------------------------------------------------
             '' No6
@@ -563,7 +563,7 @@ Public Class FormSubp
                 Ktei.Y = mNo6(1) * intZoomRate
                 Ktei.Width = mNo6(2) * intZoomRate
                 Ktei.Height = mNo6(3) * intZoomRate
-                gBeans.DrawImage(picNo6.Image, Ktei)
+                gBeans.DrawImage(picNo6.Image, Ktei, 0, 0, picNo6.Image.Width, picNo6.Image.Height, GraphicsUnit.Pixel, ia)
             End If
 
 
@@ -709,6 +709,7 @@ Public Class FormSubp
             End If
 
             ''保存モード
+            intBeans.Dispose()
             intBeans = CType(picPreview.Image.Clone, Bitmap)
             intBeans.Save(sfd.FileName)
 

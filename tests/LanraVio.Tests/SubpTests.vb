@@ -81,6 +81,8 @@ Public Class SubpTests
                                               {Ui.PixelOf(f.picPreview.Image, 6, 8), Ui.PixelOf(f.picPreview.Image, 24, 8), Ui.PixelOf(f.picPreview.Image, 40, 8)})
                                  Ui.Drop(f.lblBaseFile, Ui.Png(Color.Blue, 24, 8))
                                  Assert.Null(f.picPreview.Image)
+                                 ' a digit's black is transparent: the base shows through
+                                 Ui.Drop(f.lblNo3, Ui.Png(Color.Black, 8, 8))
                                  Ui.Raise(f, "OnKeyUp", New KeyEventArgs(Keys.F2))
                                  Assert.Equal({Color.Lime.ToArgb(), Color.Blue.ToArgb()}, {Ui.PixelOf(f.picPreview.Image, 24, 8), Ui.PixelOf(f.picPreview.Image, 40, 8)})
                                  Ui.Expect(Sub(save)
