@@ -310,7 +310,7 @@ Partial Public Class FormMain
     End Sub
 
     'フォルダ指定
-    Private Sub MenusNothing_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenusToolCastamu.Click
+    Private Sub MenusToolCastamu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenusToolCastamu.Click
         Try
             Dim folderDlg As FolderBrowserDialog = Nothing
             folderDlg = New FolderBrowserDialog

@@ -60,7 +60,7 @@ Partial Public Class FormMain
     ''' <summary>
     ''' This only resets the cursor.
     ''' </summary>
-    Private Sub lblBaseFile_DragLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
+    Private Sub lbl_DragLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
         lblKumeiFuda.DragLeave, lblSyahyo.DragLeave, lblHeadMark.DragLeave, lblNoplateFbase.DragLeave, lblSyubetuFuda.DragLeave, lblUnban3.DragLeave, lblUnban2.DragLeave, lblUnban1.DragLeave, lblNoplateSbase.DragLeave, lblNoplateS.DragLeave, lblNoplateF.DragLeave, lblIkisakiMaku.DragLeave, lblMakerPlate.DragLeave, lblGousyaFuda.DragLeave, lblHoukoumaku.DragLeave, lblBaseFile.DragLeave
         Try
             Me.Cursor = Cursors.Default
@@ -76,7 +76,7 @@ Partial Public Class FormMain
     ''' name, so renaming a label stops its drops without any message. Only the first dropped path
     ''' is used.
     ''' </summary>
-    Private Sub lblBaseFile_DragDrop(ByVal sender As Object, ByVal e As DragEventArgs) Handles _
+    Private Sub lbl_DragDrop(ByVal sender As Object, ByVal e As DragEventArgs) Handles _
             lblNoplateFbase.DragDrop, lblSyahyo.DragDrop, lblNoplateS.DragDrop, lblNoplateSbase.DragDrop, lblNoplateF.DragDrop, lblMakerPlate.DragDrop, lblKumeiFuda.DragDrop, lblIkisakiMaku.DragDrop, lblHoukoumaku.DragDrop, lblHeadMark.DragDrop, lblGousyaFuda.DragDrop, lblBaseFile.DragDrop, lblUnban1.DragDrop, lblUnban2.DragDrop, lblUnban3.DragDrop, lblSyubetuFuda.DragDrop
 
 

@@ -255,7 +255,7 @@ Partial Public Class FormMain
     ''' <summary>
     ''' メニュー｜ヘルプ｜バージョン情報
     ''' </summary>
-    Private Sub MenusHekpVer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenusHelpVerinfo.Click
+    Private Sub MenusHelpVerinfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenusHelpVerinfo.Click
         Try
             Dim fv As New FormVer
             ' A form shown with ShowDialog is not disposed when it closes, so it is disposed here.

@@ -56,7 +56,7 @@ Public Class FormSubp
     ''---------------------------------------------------------------------------
     ''   読み込み処理
     ''---------------------------------------------------------------------------
-    Private Sub FormMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub FormSubp_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
             ' Paired with ResumeLayout in Finally so layout resumes even when loading fails.
             Me.SuspendLayout()
@@ -296,7 +296,7 @@ Public Class FormSubp
     ''---------------------------------------------------------------------------
     ''   ラベル操作（ドラッグリーブ処理）
     ''---------------------------------------------------------------------------
-    Private Sub lblBaseFile_DragLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblNo6.DragLeave, lblNo5.DragLeave, lblNo4.DragLeave, lblNo3.DragLeave, lblNo2.DragLeave, lblNo1.DragLeave, lblBaseFile.DragLeave
+    Private Sub lbl_DragLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblNo6.DragLeave, lblNo5.DragLeave, lblNo4.DragLeave, lblNo3.DragLeave, lblNo2.DragLeave, lblNo1.DragLeave, lblBaseFile.DragLeave
         Try
             Me.Cursor = Cursors.Default
 
@@ -307,7 +307,7 @@ Public Class FormSubp
     ''---------------------------------------------------------------------------
     ''   ラベル操作（ドラッグドロップ処理）
     ''---------------------------------------------------------------------------
-    Private Sub lblBaseFile_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblNo6.DragDrop, lblNo5.DragDrop, lblNo4.DragDrop, lblNo3.DragDrop, lblNo2.DragDrop, lblNo1.DragDrop, lblBaseFile.DragDrop
+    Private Sub lbl_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lblNo6.DragDrop, lblNo5.DragDrop, lblNo4.DragDrop, lblNo3.DragDrop, lblNo2.DragDrop, lblNo1.DragDrop, lblBaseFile.DragDrop
         Try
             Dim ctrlLbl As Label = DirectCast(sender, Label)
             Dim strLblName As String
