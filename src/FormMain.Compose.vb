@@ -474,7 +474,7 @@ Partial Public Class FormMain
 	''' disabled. With inImgClr True the part images are also disposed. With False they are kept,
 	''' and subImageCrt skips them because it draws only labels in cOKColor.
 	''' </summary>
-	Private Sub subHeansyuInit(ByVal inImgClr As Boolean)
+	Private Sub subHensyuInit(ByVal inImgClr As Boolean)
 
 		Try
 			With Me

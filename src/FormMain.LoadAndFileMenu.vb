@@ -43,7 +43,7 @@ Partial Public Class FormMain
             Call subAdoTableCrt()
             ' This runs after subAdoTableCrt, which handles its own errors, so it runs even when
             ' the data files were missing.
-            Call subHeansyuInit(True)
+            Call subHensyuInit(True)
             '選択部品名称表示クリア
             lblBaseName.Text = "ツリー表示から車両を選択して下さい。"
             'ラジオボタン処理
@@ -253,7 +253,7 @@ Partial Public Class FormMain
                 madoDset = Nothing
             End If
             'Appセットファイル終了
-            Call subSaveSatting()
+            Call subSaveSetting()
         Catch xexc As Exception
             Call subErrMsgShow(xexc.Message, Reflection.MethodBase.GetCurrentMethod.DeclaringType.ToString, Reflection.MethodBase.GetCurrentMethod.Name)
         Finally
@@ -270,7 +270,7 @@ Partial Public Class FormMain
             '画面クリア
             Call subBasefileInit()
             'ベース作成
-            Call subHeansyuInit(True)
+            Call subHensyuInit(True)
             'プレビュー、画像クリア
             Call btnClrCopy_Click(Nothing, Nothing)
         Catch xexc As Exception

@@ -440,17 +440,17 @@ Partial Public Class FormMain
 
             Select Case UCase(l_btn.Name)
                 Case "BTNSUBPH"
-                    fsp.prpHensyuoNo = 0
+                    fsp.prpHensyuNo = 0
                     fsp.prpSubPartNo = ""
                 Case "BTNSUBPART1"
-                    fsp.prpHensyuoNo = 1
+                    fsp.prpHensyuNo = 1
                     ' A DBNull column becomes an empty string through ToString.
                     fsp.prpSubPartNo = madoPartsView.Item(mintSelRow)("Subpartno1").ToString
                 Case "BTNSUBPART2"
-                    fsp.prpHensyuoNo = 2
+                    fsp.prpHensyuNo = 2
                     fsp.prpSubPartNo = madoPartsView.Item(mintSelRow)("Subpartno2").ToString
                 Case "BTNSUBPART3"
-                    fsp.prpHensyuoNo = 3
+                    fsp.prpHensyuNo = 3
                     fsp.prpSubPartNo = madoPartsView.Item(mintSelRow)("Subpartno3").ToString
                 Case Else
                     ' For an unknown button, the form is disposed of without being shown.

@@ -58,7 +58,7 @@ Partial Public Class FormMain
         End Try
     End Sub
 
-    Private Sub subSaveSatting()
+    Private Sub subSaveSetting()
 
         Dim intAppPathData As Integer
 

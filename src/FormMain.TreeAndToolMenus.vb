@@ -199,7 +199,7 @@ Partial Public Class FormMain
                 radSelGou.Checked = True
             End If
 
-            subHeansyuInit(True)
+            subHensyuInit(True)
             lblBaseName.Text = "ツリー表示から車両を選択して下さい。"
             subBasefileInit()
             ToolsMsg.Text = "ツリーから作成したい車両を選択し、各領域に部品画像をドラッグドロップして下さい。" & _
@@ -390,7 +390,7 @@ Partial Public Class FormMain
             ' and base image instead of reading a row.
             If e.Node.Level < 1 Then
                 ' 何もしない
-                subHeansyuInit(True)
+                subHensyuInit(True)
                 subBasefileInit()
                 Exit Sub
             End If
@@ -402,7 +402,7 @@ Partial Public Class FormMain
             mintSelRow = strTagNo
 
             ' 変数初期化
-            subHeansyuInit(False)
+            subHensyuInit(False)
 
             ' 選択車両名キャプションにセット
             lblBaseName.Text = madoPartsView.Item(strTagNo).Item("basename").ToString()

@@ -34,7 +34,7 @@ Public Class FormSubp
             mstrSubPartNo = value.TrimEnd
         End Set
     End Property
-    Public WriteOnly Property prpHensyuoNo As Integer
+    Public WriteOnly Property prpHensyuNo As Integer
         Set(value As Integer)
             mintHensyuNo = value
         End Set
@@ -135,7 +135,7 @@ Public Class FormSubp
             Dim intRowIndex As Integer = CInt(e.Node.Tag)
             ' False keeps the digit images already dropped, so they carry over to the newly
             ' selected part; only drop permission and enabled color are reset.
-            Call subHeansyuInit(False)
+            Call subHensyuInit(False)
             lblSpName.Text = FormMain.madoSubPartsView(intRowIndex)("spname").ToString
             ' Clears both base and preview before a black canvas of the new part size becomes the
             ' default base.
@@ -161,7 +161,7 @@ Public Class FormSubp
             ''文字数
             mMojisuu = CInt(FormMain.madoSubPartsView(intRowIndex)("msuu"))
             ' Only the first mMojisuu slots accept drops and are marked enabled; the others stay
-            ' disabled from subHeansyuInit.
+            ' disabled from subHensyuInit.
             If mMojisuu >= 1 Then
                 lblNo1.AllowDrop = True
                 lblNo1.ForeColor = cOKcolor
@@ -624,7 +624,7 @@ Public Class FormSubp
     ''  編成処理
     ''---------------------------------------------------------------------------
     '''' <param name="inImgClr">番号選択リセット時にTrue</param>
-    Private Sub subHeansyuInit(ByVal inImgClr As Boolean)
+    Private Sub subHensyuInit(ByVal inImgClr As Boolean)
         Try
             ''1
             lblNo1.AllowDrop = False
