@@ -26,16 +26,14 @@ Partial Public Class FormMain
         lblKumeiFuda.DragEnter, lblSyahyo.DragEnter, lblHeadMark.DragEnter, lblNoplateFbase.DragEnter, lblSyubetuFuda.DragEnter, lblUnban3.DragEnter, lblUnban2.DragEnter, lblUnban1.DragEnter, lblNoplateSbase.DragEnter, lblNoplateS.DragEnter, lblNoplateF.DragEnter, lblIkisakiMaku.DragEnter, lblMakerPlate.DragEnter, lblGousyaFuda.DragEnter, lblHoukoumaku.DragEnter, lblBaseFile.DragEnter
 
         Try
-            Dim ret_Renamed As Boolean = e.Data.GetDataPresent(DataFormats.FileDrop)
-            If ret_Renamed = True Then
-                Dim paths_Renamed() As String
+            Dim ret As Boolean = e.Data.GetDataPresent(DataFormats.FileDrop)
+            If ret = True Then
+                Dim paths() As String
                 Try
-                    paths_Renamed = CType(e.Data.GetData(DataFormats.FileDrop, False), String())
-                    ret_Renamed = If(paths_Renamed(0).EndsWith(".bmp", StringComparison.CurrentCultureIgnoreCase) _
-                                       OrElse paths_Renamed(0).EndsWith(".png", StringComparison.CurrentCultureIgnoreCase), _
-                                       True, _
-                                       False)
-                    If ret_Renamed = True Then
+                    paths = CType(e.Data.GetData(DataFormats.FileDrop, False), String())
+                    ret = paths(0).EndsWith(".bmp", StringComparison.CurrentCultureIgnoreCase) _
+                          OrElse paths(0).EndsWith(".png", StringComparison.CurrentCultureIgnoreCase)
+                    If ret = True Then
                         e.Effect = DragDropEffects.Copy
                     Else
                         e.Effect = DragDropEffects.None
@@ -82,7 +80,7 @@ Partial Public Class FormMain
 
         Dim l_Label As Label
         Dim l_String As String
-        Dim paths_Renamed() As String
+        Dim paths() As String
         Dim sampleFile As String
 
         Dim intNoImage1 As Integer
@@ -96,21 +94,19 @@ Partial Public Class FormMain
 
             sampleFile = Nothing
 
-            paths_Renamed = Nothing
+            paths = Nothing
             l_String = Nothing
 
             ' An unreadable drop ends the handler with no message and leaves the preview and save
             ' buttons as they were.
             Try
-                paths_Renamed = CType(e.Data.GetData(DataFormats.FileDrop, False), String())
-                l_String = CStr(paths_Renamed(0))
+                paths = CType(e.Data.GetData(DataFormats.FileDrop, False), String())
+                l_String = paths(0)
             Catch ex As Exception
                 Exit Sub
             End Try
-            Dim bln As Boolean = If(paths_Renamed(0).EndsWith(".bmp", StringComparison.CurrentCultureIgnoreCase) _
-                    OrElse paths_Renamed(0).EndsWith(".png", StringComparison.CurrentCultureIgnoreCase), _
-                    True, _
-                    False)
+            Dim bln As Boolean = paths(0).EndsWith(".bmp", StringComparison.CurrentCultureIgnoreCase) _
+                    OrElse paths(0).EndsWith(".png", StringComparison.CurrentCultureIgnoreCase)
 
             ' A drop that is not .bmp or .png loads nothing, but the button state below is still
             ' refreshed.
@@ -241,7 +237,7 @@ Partial Public Class FormMain
                             ' handler reports it.
                             intNoImage1 = fncNoImageAdd(picNoplateF, l_String, CInt(numNoplateFW.Value), CInt(numNoplateFH.Value), CInt(numNoStringFX.Value), CInt(numNoStringFY.Value))
                             If intNoImage1 <> 0 Then
-                                numNoStringFX.Value = CDec(intNoImage1)
+                                numNoStringFX.Value = intNoImage1
                             End If
                         Case "LBLNOPLATEFBASE"
                             If picNoplateFbase.Image IsNot Nothing Then
@@ -252,7 +248,7 @@ Partial Public Class FormMain
                         Case "LBLNOPLATES"
                             intNoImage2 = fncNoImageAdd(picNoplateS, l_String, CInt(numNoplateSW.Value), CInt(numNoplateSH.Value), CInt(numNoStringSX.Value), CInt(numNoStringSY.Value))
                             If intNoImage2 <> 0 Then
-                                numNoStringSX.Value = CDec(intNoImage2)
+                                numNoStringSX.Value = intNoImage2
                             End If
                         Case "LBLNOPLATESBASE"
                             If picNoplateSbase.Image IsNot Nothing Then
@@ -295,14 +291,11 @@ Partial Public Class FormMain
     ''' </summary>
     Private Sub btnClrCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClrCopy.Click
         Try
-            Dim tmpe As TreeViewEventArgs
-
             lblBaseFile.Text = ""
 
             Call subBasefileInit()
-            tmpe = New TreeViewEventArgs(TreeView.SelectedNode)
 
-            Call Me.TreeView_AfterSelect(Nothing, tmpe)
+            Call Me.TreeView_AfterSelect(Nothing, New TreeViewEventArgs(TreeView.SelectedNode))
 
             ' The button is disabled only after the reload succeeds. If the reload throws, the
             ' button stays enabled so the clear can be tried again.
@@ -345,8 +338,6 @@ Partial Public Class FormMain
     ''' </summary>
     Private Sub radSize_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles radSize512.CheckedChanged, radSize256.CheckedChanged, radSize128.CheckedChanged
 
-        Dim tmpe As TreeViewEventArgs
-
         Try
 
             ' Nothing is reloaded when no node is selected or when a top-level node is selected.
@@ -358,11 +349,9 @@ Partial Public Class FormMain
                 Exit Sub
             End If
 
-            tmpe = New TreeViewEventArgs(TreeView.SelectedNode)
-
             ' The selected node is reloaded at the new size first, and then the front and side
             ' number plates are cleared.
-            TreeView_AfterSelect(Nothing, tmpe)
+            TreeView_AfterSelect(Nothing, New TreeViewEventArgs(TreeView.SelectedNode))
 
             btnNoplateFClr_Click(Nothing, Nothing)
             btnNoplateSClr_Click(Nothing, Nothing)
@@ -379,11 +368,7 @@ Partial Public Class FormMain
     ''' </summary>
     Private Sub radPicNormal_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles radPicNormal.CheckedChanged, radPicJust.CheckedChanged
         Try
-            Dim tmpb As RadioButton
-
-            tmpb = CType(sender, RadioButton)
-
-            If tmpb.Name.ToUpper = "RADPICJUST" Then
+            If CType(sender, RadioButton).Name.ToUpper = "RADPICJUST" Then
                 picGousyaFuda.SizeMode = PictureBoxSizeMode.Zoom
                 picHeadMark.SizeMode = PictureBoxSizeMode.Zoom
                 picHoukouMaku.SizeMode = PictureBoxSizeMode.Zoom

@@ -13,9 +13,8 @@ Partial Public Class FormMain
     Private Sub MenusToolGetNewPoint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenusToolGetNewPoint.Click
         Dim objWeb As New WebClient
         Try
-            Dim dlg As New DialogResult
             ' Button2, Cancel, is the default, so pressing Enter does not start the download.
-            dlg = MessageBox.Show("最新座標データに更新します。(インターネット接続必須)" & vbCrLf & _
+            Dim dlg As DialogResult = MessageBox.Show("最新座標データに更新します。(インターネット接続必須)" & vbCrLf & _
                                   "既に最新であってもダウンロードします。手抜きですいません。", Me.Text, MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
             If dlg = DialogResult.Cancel Then
                 Exit Sub
@@ -183,14 +182,13 @@ Partial Public Class FormMain
             madoDset = New DataSet
             subAdoTableCrt()
 
-            Dim bolSelectTemp As Boolean = True
             ' Setting Checked to False and back to True raises CheckedChanged, so
             ' radSel_CheckedChanged rebuilds the tree from the new DataSet even though the chosen
-            ' mode does not change. Comparing with True is the same as testing Checked.
-            If bolSelectTemp = radSelGou.Checked Then
+            ' mode does not change.
+            If radSelGou.Checked Then
                 radSelGou.Checked = False
                 radSelGou.Checked = True
-            ElseIf bolSelectTemp = radSelKind.Checked Then
+            ElseIf radSelKind.Checked Then
                 radSelKind.Checked = False
                 radSelKind.Checked = True
             End If
@@ -298,7 +296,7 @@ Partial Public Class FormMain
                     For t As Integer = 0 To madoPartsView.Count - 1
 
                         ' 3項、台数
-                        strCompareGrp = CStr(madoPartsView.Item(t).Item("gousuu").ToString)
+                        strCompareGrp = madoPartsView.Item(t).Item("gousuu").ToString
                         If strCompareGrp <> strCompareChld Then
                             ' ブレイク時、パーツ台数、台数名ビューのロード
                             strCompareChld = strCompareGrp
@@ -336,7 +334,7 @@ Partial Public Class FormMain
                     For t As Integer = 0 To madoPartsView.Count - 1
 
                         ' 2項、車両種別
-                        strCompareGrp = CStr(madoPartsView.Item(t).Item("carcate").ToString)
+                        strCompareGrp = madoPartsView.Item(t).Item("carcate").ToString
 
                         If strCompareGrp <> strCompareChld Then
                             ' ブレイク時、パーツ台数、台数名ビューのロード
@@ -347,7 +345,7 @@ Partial Public Class FormMain
                             objParentNode = New System.Windows.Forms.TreeNode
                             ' As with the gou view, every carcate in Parts needs a matching row
                             ' here, or the build stops at this point with an error shown.
-                            objParentNode.Text = CStr(madoCarView.Item(0).Item("carcatename").ToString)
+                            objParentNode.Text = madoCarView.Item(0).Item("carcatename").ToString
                             ' 親ノードをツリーに登録()
                             TreeView.Nodes.Add(objParentNode)
 
@@ -357,8 +355,8 @@ Partial Public Class FormMain
                         ' The child text joins gousuu and basename with one space; for example,
                         ' gousuu "3" and basename "X" give "3 X".
                         objChildNode.Text = _
-                        CStr(madoPartsView.Item(t).Item("gousuu").ToString) & " " & _
-                        CStr(madoPartsView.Item(t).Item("basename").ToString)
+                        madoPartsView.Item(t).Item("gousuu").ToString & " " & _
+                        madoPartsView.Item(t).Item("basename").ToString
                         ' Tagに、パーツの行番号をセット
                         objChildNode.Tag = t
                         ' 子ノードにパーツ名をセット
@@ -396,16 +394,16 @@ Partial Public Class FormMain
             End If
 
             ' TreeView 選択時にデータグリッドビューに1レコード表示
-            Dim strTagNo As Integer = CInt(e.Node.Tag)
+            Dim intTagNo As Integer = CInt(e.Node.Tag)
 
             ' 現在選択行をグローバルモジュールに待避
-            mintSelRow = strTagNo
+            mintSelRow = intTagNo
 
             ' 変数初期化
             subHensyuInit(False)
 
             ' 選択車両名キャプションにセット
-            lblBaseName.Text = madoPartsView.Item(strTagNo).Item("basename").ToString()
+            lblBaseName.Text = madoPartsView.Item(intTagNo).Item("basename").ToString()
 
             ' While a base file was loaded by hand, the label holds this marker and the automatic
             ' reload is skipped, so the hand-loaded image stays. The selected row and name above
@@ -416,10 +414,10 @@ Partial Public Class FormMain
 
                 ' 車カテゴリテーブルにセット
                 madoCarView.RowFilter = "carcate = '" _
-                    & madoPartsView.Item(strTagNo).Item("carcate").ToString() & "'"
+                    & madoPartsView.Item(intTagNo).Item("carcate").ToString() & "'"
 
                 ' ベースファイル用にファイル名をセット
-                lblBaseFile.Text = (madoPartsView.Item(strTagNo).Item("basefile").ToString()).Trim
+                lblBaseFile.Text = (madoPartsView.Item(intTagNo).Item("basefile").ToString()).Trim
                 ' 拡張子前にサンプルインサート
                 Dim intPoint As Integer = InStr(lblBaseFile.Text, ".")
                 If intPoint > 0 Then
