@@ -14,7 +14,7 @@ Partial Public Class FormMain
 			Dim lblCopy As Label = DirectCast(sender, Label)
 			' Only a label shown in blue accepts a paste. Any other ForeColor makes the click do
 			' nothing.
-			If lblCopy.ForeColor <> Color.Blue Then
+			If lblCopy.ForeColor <> cOKColor Then
 				Return
 			End If
 			' The match is on the upper-cased control name. A label added to Handles without a
@@ -138,14 +138,10 @@ Partial Public Class FormMain
 	''' go. Each call keeps exactly one undo snapshot, so only the last glyph can be undone.
 	''' </summary>
 	Private Function fncNoImageAdd(ByVal inPic As PictureBox, ByVal inFileName As String, ByVal inWidth As Integer, ByVal inHeight As Integer, ByVal inStringX As Integer, ByVal inStringY As Integer) As Integer
-		Dim tmpMsg() As String
-
-		Dim tmpBitmap2 As Bitmap = Nothing
-		Dim tmpBitmap3 As Bitmap = Nothing
-		Dim tmpGraphics3 As Graphics = Nothing
+		Dim tmpGlyph As Bitmap = Nothing
+		Dim tmpPlate As Bitmap = Nothing
+		Dim tmpGraphics As Graphics = Nothing
 		Dim tmpRect As New Rectangle
-
-		tmpMsg = Nothing
 
 		Try
 			' Only a box named exactly "picNoplateS" uses the S backup; every other PictureBox
@@ -176,55 +172,55 @@ Partial Public Class FormMain
 			tmpRect.Width = inWidth
 			tmpRect.Height = inHeight
 
-			tmpBitmap3 = New Bitmap(tmpRect.Width, tmpRect.Height)
+			tmpPlate = New Bitmap(tmpRect.Width, tmpRect.Height)
 			' A Bitmap built from a file holds that file until disposed. The Finally block
 			' releases it even when drawing fails.
-			tmpBitmap2 = New Bitmap(inFileName)
+			tmpGlyph = New Bitmap(inFileName)
 
-			tmpGraphics3 = Graphics.FromImage(tmpBitmap3)
+			tmpGraphics = Graphics.FromImage(tmpPlate)
 
 			' The black fill is the colour subImageCrt later keys out as transparent. Any other
 			' fill colour would hide the plate base in the preview.
-			tmpGraphics3.FillRectangle(Brushes.Black, tmpRect)
+			tmpGraphics.FillRectangle(Brushes.Black, tmpRect)
 			If Not (inPic.Image Is Nothing) Then
 				' The previous plate is drawn unscaled at 0,0, so earlier glyphs keep their
 				' positions. A canvas smaller than the old image crops it.
-				tmpGraphics3.DrawImage(inPic.Image, 0, 0)
+				tmpGraphics.DrawImage(inPic.Image, 0, 0)
 			End If
-			tmpGraphics3.DrawImage(tmpBitmap2, inStringX, inStringY)
+			tmpGraphics.DrawImage(tmpGlyph, inStringX, inStringY)
 
 			If Not (inPic.Image Is Nothing) Then
 				inPic.Image.Dispose()
 				inPic.Image = Nothing
 			End If
 
-			' The clone must be stored before Finally disposes tmpBitmap3, which still backs this
+			' The clone must be stored before Finally disposes tmpPlate, which still backs this
 			' drawing.
-			inPic.Image = tmpBitmap3.Clone
+			inPic.Image = tmpPlate.Clone
 
 			' The returned next X is capped by numNoStringSX.Maximum for both plates. Example: X
 			' 40 plus a glyph 12 wide returns 52, unless that maximum is lower.
-			If (inStringX + tmpBitmap2.Width > numNoStringSX.Maximum) Then
+			If (inStringX + tmpGlyph.Width > numNoStringSX.Maximum) Then
 				Return CType(numNoStringSX.Maximum, Integer)
 			Else
-				Return inStringX + tmpBitmap2.Width
+				Return inStringX + tmpGlyph.Width
 			End If
 		Catch ex As Exception
 			subErrMsgShow(ex.Message, System.Reflection.MethodBase.GetCurrentMethod.DeclaringType.ToString, System.Reflection.MethodBase.GetCurrentMethod.Name)
 			Return 0
 		Finally
-			If Not (tmpGraphics3 Is Nothing) Then
-				tmpGraphics3.Dispose()
-				tmpGraphics3 = Nothing
+			If Not (tmpGraphics Is Nothing) Then
+				tmpGraphics.Dispose()
+				tmpGraphics = Nothing
 			End If
-			If Not (tmpBitmap3 Is Nothing) Then
-				tmpBitmap3.Dispose()
-				tmpBitmap3 = Nothing
+			If Not (tmpPlate Is Nothing) Then
+				tmpPlate.Dispose()
+				tmpPlate = Nothing
 			End If
 
-			If Not (tmpBitmap2 Is Nothing) Then
-				tmpBitmap2.Dispose()
-				tmpBitmap2 = Nothing
+			If Not (tmpGlyph Is Nothing) Then
+				tmpGlyph.Dispose()
+				tmpGlyph = Nothing
 			End If
 		End Try
 	End Function
@@ -236,14 +232,12 @@ Partial Public Class FormMain
 	''' come last over their bases.
 	''' </summary>
 	Private Sub subImageCrt()
-		Dim tmpGraphics3 As Graphics = Nothing
-		Dim objIA3 As Imaging.ImageAttributes = Nothing
-		Dim tmpNo As Integer
+		Dim tmpGraphics As Graphics = Nothing
+		Dim objIA As Imaging.ImageAttributes = Nothing
+		Dim intZahyoRatio As Integer
 		Dim tmpRect As New Rectangle
-		Dim tmpMsg() As String
 
-		Dim tmpBitmap2 As Bitmap
-		tmpMsg = Nothing
+		Dim tmpCanvas As Bitmap
 
 		Try
 			' Without a base image the preview is left unchanged.
@@ -251,38 +245,38 @@ Partial Public Class FormMain
 				Exit Sub
 			End If
 
-			objIA3 = New Imaging.ImageAttributes
-			objIA3.SetColorKey(Color.Black, Color.Black)
+			objIA = New Imaging.ImageAttributes
+			objIA.SetColorKey(Color.Black, Color.Black)
 
 			' The canvas side is 128 times the factor, e.g. the 512 option gives 4, so the canvas
 			' is 512 by 512. Any other selection gives 128.
 			Select Case True
 				Case radSize256.Checked = True
-					tmpNo = 2
+					intZahyoRatio = 2
 				Case radSize512.Checked = True
-					tmpNo = 4
+					intZahyoRatio = 4
 				Case Else
-					tmpNo = 1
+					intZahyoRatio = 1
 			End Select
 
-			tmpBitmap2 = New Bitmap(128 * tmpNo, 128 * tmpNo)
-			tmpGraphics3 = Graphics.FromImage(tmpBitmap2)
+			tmpCanvas = New Bitmap(128 * intZahyoRatio, 128 * intZahyoRatio)
+			tmpGraphics = Graphics.FromImage(tmpCanvas)
 
 
 			' Both branches stretch the base to the whole canvas, whatever its original size.
 			If (Me.picBaseFile.Image.Size.Width = 128 AndAlso Me.picBaseFile.Image.Size.Height = 128) Then
 				tmpRect.X = 0
 				tmpRect.Y = 0
-				tmpRect.Width = 128 * tmpNo
-				tmpRect.Height = 128 * tmpNo
+				tmpRect.Width = 128 * intZahyoRatio
+				tmpRect.Height = 128 * intZahyoRatio
 
-				tmpGraphics3.DrawImage(Me.picBaseFile.Image, tmpRect)
+				tmpGraphics.DrawImage(Me.picBaseFile.Image, tmpRect)
 			Else
 				tmpRect.X = 0
 				tmpRect.Y = 0
-				tmpRect.Width = 128 * tmpNo
-				tmpRect.Height = 128 * tmpNo
-				tmpGraphics3.DrawImage(Me.picBaseFile.Image, tmpRect)
+				tmpRect.Width = 128 * intZahyoRatio
+				tmpRect.Height = 128 * intZahyoRatio
+				tmpGraphics.DrawImage(Me.picBaseFile.Image, tmpRect)
 			End If
 
 			' A part is drawn only when its label has cOKColor and it has an image. Its X, Y, W
@@ -293,7 +287,7 @@ Partial Public Class FormMain
 				tmpRect.Width = CType(Me.numSyahyoW.Value, Integer)
 				tmpRect.Height = CType(Me.numSyahyoH.Value, Integer)
 
-				tmpGraphics3.DrawImage(Me.picSyahyo.Image, tmpRect)
+				tmpGraphics.DrawImage(Me.picSyahyo.Image, tmpRect)
 			End If
 
 			If (lblNoplateFbase.ForeColor = cOKColor AndAlso Not Me.picNoplateFbase.Image Is Nothing) Then
@@ -301,7 +295,7 @@ Partial Public Class FormMain
 				tmpRect.Y = CType(Me.numNoplateFbaseY.Value, Integer)
 				tmpRect.Width = CType(Me.numNoplateFbaseW.Value, Integer)
 				tmpRect.Height = CType(Me.numNoplateFbaseH.Value, Integer)
-				tmpGraphics3.DrawImage(Me.picNoplateFbase.Image, tmpRect)
+				tmpGraphics.DrawImage(Me.picNoplateFbase.Image, tmpRect)
 			End If
 
 
@@ -310,7 +304,7 @@ Partial Public Class FormMain
 				tmpRect.Y = CType(Me.numNoplateSbaseY.Value, Integer)
 				tmpRect.Width = CType(Me.numNoplateSbaseW.Value, Integer)
 				tmpRect.Height = CType(Me.numNoplateSbaseH.Value, Integer)
-				tmpGraphics3.DrawImage(Me.picNoplateSbase.Image, tmpRect)
+				tmpGraphics.DrawImage(Me.picNoplateSbase.Image, tmpRect)
 			End If
 
 			If (lblHoukoumaku.ForeColor = cOKColor AndAlso Not Me.picHoukouMaku.Image Is Nothing) Then
@@ -319,7 +313,7 @@ Partial Public Class FormMain
 				tmpRect.Width = CType(Me.numHoukouMakuW.Value, Integer)
 				tmpRect.Height = CType(Me.numHoukouMakuH.Value, Integer)
 
-				tmpGraphics3.DrawImage(Me.picHoukouMaku.Image, tmpRect)
+				tmpGraphics.DrawImage(Me.picHoukouMaku.Image, tmpRect)
 			End If
 
 			If (lblSyubetuFuda.ForeColor = cOKColor AndAlso Not Me.picSyubetuFuda.Image Is Nothing) Then
@@ -327,7 +321,7 @@ Partial Public Class FormMain
 				tmpRect.Y = CType(Me.numSyubetuFudaY.Value, Integer)
 				tmpRect.Width = CType(Me.numSyubetuFudaW.Value, Integer)
 				tmpRect.Height = CType(Me.numSyubetuFudaH.Value, Integer)
-				tmpGraphics3.DrawImage(Me.picSyubetuFuda.Image, tmpRect)
+				tmpGraphics.DrawImage(Me.picSyubetuFuda.Image, tmpRect)
 			End If
 
 			If (lblGousyaFuda.ForeColor = cOKColor AndAlso Not Me.picGousyaFuda.Image Is Nothing) Then
@@ -335,7 +329,7 @@ Partial Public Class FormMain
 				tmpRect.Y = CType(Me.numGousyaFudaY.Value, Integer)
 				tmpRect.Width = CType(Me.numGousyaFudaW.Value, Integer)
 				tmpRect.Height = CType(Me.numGousyaFudaH.Value, Integer)
-				tmpGraphics3.DrawImage(Me.picGousyaFuda.Image, tmpRect)
+				tmpGraphics.DrawImage(Me.picGousyaFuda.Image, tmpRect)
 			End If
 
 			If (lblHeadMark.ForeColor = cOKColor AndAlso Not Me.picHeadMark.Image Is Nothing) Then
@@ -344,7 +338,7 @@ Partial Public Class FormMain
 				tmpRect.Width = CType(Me.numHeadMarkW.Value, Integer)
 				tmpRect.Height = CType(Me.numHeadMarkH.Value, Integer)
 
-				tmpGraphics3.DrawImage(Me.picHeadMark.Image, tmpRect)
+				tmpGraphics.DrawImage(Me.picHeadMark.Image, tmpRect)
 			End If
 
 			If (lblMakerPlate.ForeColor = cOKColor AndAlso Not Me.picMakerPlate.Image Is Nothing) Then
@@ -352,7 +346,7 @@ Partial Public Class FormMain
 				tmpRect.Y = CType(Me.numMakerPlateY.Value, Integer)
 				tmpRect.Width = CType(Me.numMakerPlateW.Value, Integer)
 				tmpRect.Height = CType(Me.numMakerPlateH.Value, Integer)
-				tmpGraphics3.DrawImage(Me.picMakerPlate.Image, tmpRect)
+				tmpGraphics.DrawImage(Me.picMakerPlate.Image, tmpRect)
 			End If
 
 			If (lblKumeiFuda.ForeColor = cOKColor AndAlso Not Me.picKumeiFuda.Image Is Nothing) Then
@@ -360,7 +354,7 @@ Partial Public Class FormMain
 				tmpRect.Y = CType(Me.numKumeiFudaY.Value, Integer)
 				tmpRect.Width = CType(Me.numKumeiFudaW.Value, Integer)
 				tmpRect.Height = CType(Me.numKumeiFudaH.Value, Integer)
-				tmpGraphics3.DrawImage(Me.picKumeiFuda.Image, tmpRect)
+				tmpGraphics.DrawImage(Me.picKumeiFuda.Image, tmpRect)
 			End If
 
 			If (lblIkisakiMaku.ForeColor = cOKColor AndAlso Not Me.picIkisakiMaku.Image Is Nothing) Then
@@ -369,7 +363,7 @@ Partial Public Class FormMain
 				tmpRect.Width = CType(Me.numIkisakiMakuW.Value, Integer)
 				tmpRect.Height = CType(Me.numIkisakiMakuH.Value, Integer)
 
-				tmpGraphics3.DrawImage(Me.picIkisakiMaku.Image, tmpRect)
+				tmpGraphics.DrawImage(Me.picIkisakiMaku.Image, tmpRect)
 			End If
 
 			If (lblUnban1.ForeColor = cOKColor AndAlso Not Me.picUnban1.Image Is Nothing) Then
@@ -378,7 +372,7 @@ Partial Public Class FormMain
 				tmpRect.Width = CType(Me.numUnban1W.Value, Integer)
 				tmpRect.Height = CType(Me.numUnban1H.Value, Integer)
 
-				tmpGraphics3.DrawImage(Me.picUnban1.Image, tmpRect)
+				tmpGraphics.DrawImage(Me.picUnban1.Image, tmpRect)
 			End If
 			If (lblUnban2.ForeColor = cOKColor AndAlso Not Me.picUnban2.Image Is Nothing) Then
 				tmpRect.X = CType(Me.numUnban2X.Value, Integer)
@@ -386,7 +380,7 @@ Partial Public Class FormMain
 				tmpRect.Width = CType(Me.numUnban2W.Value, Integer)
 				tmpRect.Height = CType(Me.numUnban2H.Value, Integer)
 
-				tmpGraphics3.DrawImage(Me.picUnban2.Image, tmpRect)
+				tmpGraphics.DrawImage(Me.picUnban2.Image, tmpRect)
 			End If
 			If (lblUnban3.ForeColor = cOKColor AndAlso Not Me.picUnban3.Image Is Nothing) Then
 				tmpRect.X = CType(Me.numUnban3X.Value, Integer)
@@ -394,7 +388,7 @@ Partial Public Class FormMain
 				tmpRect.Width = CType(Me.numUnban3W.Value, Integer)
 				tmpRect.Height = CType(Me.numUnban3H.Value, Integer)
 
-				tmpGraphics3.DrawImage(Me.picUnban3.Image, tmpRect)
+				tmpGraphics.DrawImage(Me.picUnban3.Image, tmpRect)
 			End If
 
 
@@ -404,10 +398,10 @@ Partial Public Class FormMain
 				tmpRect.Width = CType(Me.numNoplateFW.Value, Integer)
 				tmpRect.Height = CType(Me.numNoplateFH.Value, Integer)
 
-				' Number plates go through objIA3, which makes pure black transparent. Black is
+				' Number plates go through objIA, which makes pure black transparent. Black is
 				' the fill fncNoImageAdd puts behind the glyphs, so the plate base drawn earlier
 				' shows through. Glyph pixels that are exactly black vanish too.
-				tmpGraphics3.DrawImage(Me.picNoplateF.Image, tmpRect, 0, 0, Me.picNoplateF.Image.Width, Me.picNoplateF.Image.Height, GraphicsUnit.Pixel, objIA3)
+				tmpGraphics.DrawImage(Me.picNoplateF.Image, tmpRect, 0, 0, Me.picNoplateF.Image.Width, Me.picNoplateF.Image.Height, GraphicsUnit.Pixel, objIA)
 			End If
 
 
@@ -417,7 +411,7 @@ Partial Public Class FormMain
 				tmpRect.Width = CType(Me.numNoplateSW.Value, Integer)
 				tmpRect.Height = CType(Me.numNoplateSH.Value, Integer)
 
-				tmpGraphics3.DrawImage(Me.picNoplateS.Image, tmpRect, 0, 0, Me.picNoplateS.Image.Width, Me.picNoplateS.Image.Height, GraphicsUnit.Pixel, objIA3)
+				tmpGraphics.DrawImage(Me.picNoplateS.Image, tmpRect, 0, 0, Me.picNoplateS.Image.Width, Me.picNoplateS.Image.Height, GraphicsUnit.Pixel, objIA)
 			End If
 
 			If Not (picPreview.Image Is Nothing) Then
@@ -425,22 +419,22 @@ Partial Public Class FormMain
 				picPreview.Image = Nothing
 			End If
 			' The preview gets its own copy, so the working bitmap can be disposed here.
-			Me.picPreview.Image = tmpBitmap2.Clone
-			If Not (tmpBitmap2 Is Nothing) Then
-				tmpBitmap2.Dispose()
-				tmpBitmap2 = Nothing
+			Me.picPreview.Image = tmpCanvas.Clone
+			If Not (tmpCanvas Is Nothing) Then
+				tmpCanvas.Dispose()
+				tmpCanvas = Nothing
 			End If
 
 		Catch ex As Exception
 			subErrMsgShow(ex.Message, System.Reflection.MethodBase.GetCurrentMethod.DeclaringType.ToString, System.Reflection.MethodBase.GetCurrentMethod.Name)
 		Finally
-			If Not (tmpGraphics3 Is Nothing) Then
-				tmpGraphics3.Dispose()
-				tmpGraphics3 = Nothing
+			If Not (tmpGraphics Is Nothing) Then
+				tmpGraphics.Dispose()
+				tmpGraphics = Nothing
 			End If
-			If Not (objIA3 Is Nothing) Then
-				objIA3.Dispose()
-				objIA3 = Nothing
+			If Not (objIA Is Nothing) Then
+				objIA.Dispose()
+				objIA = Nothing
 			End If
 		End Try
 
