@@ -130,13 +130,13 @@ Partial Public Class FormMain
             lblHoukoumaku.Text = madoPartsView(mintSelRow).Item("houkoumakuNM").ToString()
             ' A field that is empty or only trailing blanks means the part is absent on this row.
             ' Only a non-blank field enables drop, the panel and the button and marks the label
-            ' with cOKcolor. This happens before parsing, so the part stays enabled even if its
+            ' with cOKColor. This happens before parsing, so the part stays enabled even if its
             ' coordinates then fail.
             If madoPartsView(mintSelRow).Item("houkoumaku").ToString.TrimEnd() <> "" Then
                 lblHoukoumaku.AllowDrop = True
                 pnlHoukoumaku.Enabled = True
                 btnHoukoumaku.Enabled = True
-                lblHoukoumaku.ForeColor = cOKcolor
+                lblHoukoumaku.ForeColor = cOKColor
                 Try
                     ' The field holds X:Y:W:H as integers on the 128 grid. Fewer than four pieces,
                     ' a non-number, or a scaled value outside the control's range each throw, and
@@ -169,7 +169,7 @@ Partial Public Class FormMain
                 lblSyubetuFuda.AllowDrop = True
                 pnlSyubetuFuda.Enabled = True
                 btnSyubetuFuda.Enabled = True
-                lblSyubetuFuda.ForeColor = cOKcolor
+                lblSyubetuFuda.ForeColor = cOKColor
                 Try
                     mstrBuf = madoPartsView(mintSelRow).Item("syubetufuda").ToString.Split(":"c)
                     numSyubetuFudaX.Value = CInt(mstrBuf(0)) * intZahyoRatio
@@ -191,7 +191,7 @@ Partial Public Class FormMain
                 lblGousyaFuda.AllowDrop = True
                 pnlGousyaFuda.Enabled = True
                 btnGousyaFuda.Enabled = True
-                lblGousyaFuda.ForeColor = cOKcolor
+                lblGousyaFuda.ForeColor = cOKColor
                 Try
                     mstrBuf = madoPartsView(mintSelRow).Item("gousyafuda").ToString.Split(":"c)
                     numGousyaFudaX.Value = CInt(mstrBuf(0)) * intZahyoRatio
@@ -213,7 +213,7 @@ Partial Public Class FormMain
                 lblHeadMark.AllowDrop = True
                 pnlHeadMark.Enabled = True
                 btnHeadMark.Enabled = True
-                lblHeadMark.ForeColor = cOKcolor
+                lblHeadMark.ForeColor = cOKColor
                 Try
                     mstrBuf = madoPartsView(mintSelRow).Item("headmark").ToString.Split(":"c)
                     numHeadMarkX.Value = CInt(mstrBuf(0)) * intZahyoRatio
@@ -235,7 +235,7 @@ Partial Public Class FormMain
                 lblMakerPlate.AllowDrop = True
                 pnlMakerPlate.Enabled = True
                 btnMakerPlate.Enabled = True
-                lblMakerPlate.ForeColor = cOKcolor
+                lblMakerPlate.ForeColor = cOKColor
                 Try
                     mstrBuf = madoPartsView(mintSelRow).Item("makerplate").ToString.Split(":"c)
                     numMakerPlateX.Value = CInt(mstrBuf(0)) * intZahyoRatio
@@ -257,7 +257,7 @@ Partial Public Class FormMain
                 lblKumeiFuda.AllowDrop = True
                 pnlKumeiFuda.Enabled = True
                 btnKumeiFuda.Enabled = True
-                lblKumeiFuda.ForeColor = cOKcolor
+                lblKumeiFuda.ForeColor = cOKColor
                 Try
                     mstrBuf = madoPartsView(mintSelRow).Item("kumeifuda").ToString.Split(":"c)
                     numKumeiFudaX.Value = CInt(mstrBuf(0)) * intZahyoRatio
@@ -279,7 +279,7 @@ Partial Public Class FormMain
                 lblSyahyo.AllowDrop = True
                 pnlSyahyo.Enabled = True
                 btnSyahyo.Enabled = True
-                lblSyahyo.ForeColor = cOKcolor
+                lblSyahyo.ForeColor = cOKColor
                 Try
                     mstrBuf = madoPartsView(mintSelRow).Item("syahyo").ToString.Split(":"c)
                     numSyahyoX.Value = CInt(mstrBuf(0)) * intZahyoRatio
@@ -301,7 +301,7 @@ Partial Public Class FormMain
                 lblIkisakiMaku.AllowDrop = True
                 pnlIkisakiMaku.Enabled = True
                 btnIkisakiMaku.Enabled = True
-                lblIkisakiMaku.ForeColor = cOKcolor
+                lblIkisakiMaku.ForeColor = cOKColor
                 Try
                     mstrBuf = madoPartsView(mintSelRow).Item("ikisakimaku").ToString.Split(":"c)
                     numIkisakiMakuX.Value = CInt(mstrBuf(0)) * intZahyoRatio
@@ -326,7 +326,7 @@ Partial Public Class FormMain
                 ' Each run-number slot also enables its own sub-part button. This happens only
                 ' when that slot's coordinates are present.
                 btnSubpart1.Enabled = True
-                lblUnban1.ForeColor = cOKcolor
+                lblUnban1.ForeColor = cOKColor
                 Try
                     mstrBuf = madoPartsView(mintSelRow).Item("unban1").ToString.Split(":"c)
                     numUnban1X.Value = CInt(mstrBuf(0)) * intZahyoRatio
@@ -349,7 +349,7 @@ Partial Public Class FormMain
                 pnlUnban2.Enabled = True
                 btnUnban2.Enabled = True
                 btnSubpart2.Enabled = True
-                lblUnban2.ForeColor = cOKcolor
+                lblUnban2.ForeColor = cOKColor
                 Try
                     mstrBuf = madoPartsView(mintSelRow).Item("unban2").ToString.Split(":"c)
                     numUnban2X.Value = CInt(mstrBuf(0)) * intZahyoRatio
@@ -372,7 +372,7 @@ Partial Public Class FormMain
                 pnlUnban3.Enabled = True
                 btnUnban3.Enabled = True
                 btnSubpart3.Enabled = True
-                lblUnban3.ForeColor = cOKcolor
+                lblUnban3.ForeColor = cOKColor
                 Try
                     mstrBuf = madoPartsView(mintSelRow).Item("unban3").ToString.Split(":"c)
                     numUnban3X.Value = CInt(mstrBuf(0)) * intZahyoRatio
@@ -397,7 +397,7 @@ Partial Public Class FormMain
                 ' other parts use.
                 btnNoplateFClr.Enabled = True
                 btnNoplateFundo.Enabled = True
-                lblNoplateF.ForeColor = cOKcolor
+                lblNoplateF.ForeColor = cOKColor
                 ' The front offsets are reset to 0 and enabled before the coordinates are parsed.
                 ' A malformed plate field still leaves them at 0 and usable.
                 numNoStringFX.Value = 0
@@ -427,7 +427,7 @@ Partial Public Class FormMain
                 lblNoplateFbase.AllowDrop = True
                 pnlNoplateFbase.Enabled = True
                 btnNoplateFbase.Enabled = True
-                lblNoplateFbase.ForeColor = cOKcolor
+                lblNoplateFbase.ForeColor = cOKColor
                 Try
                     mstrBuf = madoPartsView(mintSelRow).Item("noplatefbase").ToString.Split(":"c)
                     numNoplateFbaseX.Value = CInt(mstrBuf(0)) * intZahyoRatio
@@ -448,7 +448,7 @@ Partial Public Class FormMain
             If madoPartsView(mintSelRow).Item("noplates").ToString.TrimEnd() <> "" Then
                 lblNoplateS.AllowDrop = True
                 pnlNoplateS.Enabled = True
-                lblNoplateS.ForeColor = cOKcolor
+                lblNoplateS.ForeColor = cOKColor
                 btnNoplateSClr.Enabled = True
                 btnNoplateSundo.Enabled = True
                 ' The side offsets follow the same rule as the front ones: they are reset to 0 and
@@ -478,7 +478,7 @@ Partial Public Class FormMain
                 lblNoplateSbase.AllowDrop = True
                 pnlNoplateSbase.Enabled = True
                 btnNoplateSbase.Enabled = True
-                lblNoplateSbase.ForeColor = cOKcolor
+                lblNoplateSbase.ForeColor = cOKColor
                 Try
                     mstrBuf = madoPartsView(mintSelRow).Item("noplatesbase").ToString.Split(":"c)
                     numNoplateSbaseX.Value = CInt(mstrBuf(0)) * intZahyoRatio

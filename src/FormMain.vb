@@ -75,8 +75,8 @@ Partial Public Class FormMain
     ''' <summary>
     ''' This colour is used to mark a failed check in label text, as opposed to the OK colour below.
     ''' </summary>
-    Private cNGcolor As Color = Color.Red   'フォントカラー（NG色）
-    Private cOKcolor As Color = Color.Blue  'OK色
+    Private cNGColor As Color = Color.Red   'フォントカラー（NG色）
+    Private cOKColor As Color = Color.Blue  'OK色
 
     Private cstrFoxHelphp As String = "http://texture-site.example/train_texture/compose/index.html"
     Private cstrFoxNewshp As String = "http://texture-site.example/train_texture/compose/update_info.html"
