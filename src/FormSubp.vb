@@ -1,10 +1,10 @@
 Public Class FormSubp
     ''' <summary>
     ''' The label ForeColor doubles as the on/off flag for each digit slot: subImageCrt draws a slot
-    ''' only when its label shows cOKcolor, so changing these colors changes what gets drawn.
+    ''' only when its label shows cOKColor, so changing these colors changes what gets drawn.
     ''' </summary>
-    Private cNGcolor As Color = Color.Red
-    Private cOKcolor As Color = Color.Blue
+    Private cNGColor As Color = Color.Red
+    Private cOKColor As Color = Color.Blue
 
     ''' <summary>
     ''' Part size from the "spsize" column as "x:y"; it stays 0 until a part with valid size data
@@ -66,7 +66,6 @@ Public Class FormSubp
             ToolsMsg.Text = "データ読み込み中です。しばらくお待ちください。"
 
             Dim InNode As TreeNode = Nothing
-            Dim InTmpNode As TreeNode = Nothing
 
             ' prpSubPartNo must be set before the form loads; if it is Nothing, TrimEnd throws and
             ' the load error handler shows it.
@@ -124,9 +123,8 @@ Public Class FormSubp
     ''---------------------------------------------------------------------------
     Private Sub STreeView_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles STreeView.AfterSelect
         Dim strSize() As String = Nothing
-        Dim intBeans As Bitmap = Nothing
+        Dim bmpBeans As Bitmap = Nothing
         Dim gBeans As Graphics = Nothing
-        Dim ia As Imaging.ImageAttributes = Nothing
 
         Try
             ' Remembered on FormMain so the next opening of this form can select the same node
@@ -151,20 +149,20 @@ Public Class FormSubp
                 MessageBox.Show("パーツサイズの座標データが不正です。", Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End Try
 
-            intBeans = New Bitmap(mSizeX, mSizeY)
-            gBeans = Graphics.FromImage(intBeans)
+            bmpBeans = New Bitmap(mSizeX, mSizeY)
+            gBeans = Graphics.FromImage(bmpBeans)
             ''"黒"で塗りつぶす
             gBeans.FillRectangle(Brushes.Black, gBeans.VisibleClipBounds)
 
-            ' A clone is stored because intBeans is disposed in the Finally block.
-            picBaseFile.Image = CType(intBeans.Clone, Image)
+            ' A clone is stored because bmpBeans is disposed in the Finally block.
+            picBaseFile.Image = CType(bmpBeans.Clone, Image)
             ''文字数
             mMojisuu = CInt(FormMain.madoSubPartsView(intRowIndex)("msuu"))
             ' Only the first mMojisuu slots accept drops and are marked enabled; the others stay
             ' disabled from subHensyuInit.
             If mMojisuu >= 1 Then
                 lblNo1.AllowDrop = True
-                lblNo1.ForeColor = cOKcolor
+                lblNo1.ForeColor = cOKColor
                 Try
                     ' If there are fewer than four fields, the entries already filled in are kept
                     ' and the rest keep their values from an earlier part.
@@ -179,7 +177,7 @@ Public Class FormSubp
             End If
             If mMojisuu >= 2 Then
                 lblNo2.AllowDrop = True
-                lblNo2.ForeColor = cOKcolor
+                lblNo2.ForeColor = cOKColor
                 Try
                     strSize = FormMain.madoSubPartsView(intRowIndex)("ban2").ToString.Split(":"c)
                     mNo2(0) = CInt(strSize(0))
@@ -192,7 +190,7 @@ Public Class FormSubp
             End If
             If mMojisuu >= 3 Then
                 lblNo3.AllowDrop = True
-                lblNo3.ForeColor = cOKcolor
+                lblNo3.ForeColor = cOKColor
                 Try
                     strSize = FormMain.madoSubPartsView(intRowIndex)("ban3").ToString.Split(":"c)
                     mNo3(0) = CInt(strSize(0))
@@ -205,7 +203,7 @@ Public Class FormSubp
             End If
             If mMojisuu >= 4 Then
                 lblNo4.AllowDrop = True
-                lblNo4.ForeColor = cOKcolor
+                lblNo4.ForeColor = cOKColor
                 Try
                     strSize = FormMain.madoSubPartsView(intRowIndex)("ban4").ToString.Split(":"c)
                     mNo4(0) = CInt(strSize(0))
@@ -218,7 +216,7 @@ Public Class FormSubp
             End If
             If mMojisuu >= 5 Then
                 lblNo5.AllowDrop = True
-                lblNo5.ForeColor = cOKcolor
+                lblNo5.ForeColor = cOKColor
                 Try
                     strSize = FormMain.madoSubPartsView(intRowIndex)("ban5").ToString.Split(":"c)
                     mNo5(0) = CInt(strSize(0))
@@ -231,7 +229,7 @@ Public Class FormSubp
             End If
             If mMojisuu >= 6 Then
                 lblNo6.AllowDrop = True
-                lblNo6.ForeColor = cOKcolor
+                lblNo6.ForeColor = cOKColor
                 Try
                     strSize = FormMain.madoSubPartsView(intRowIndex)("ban6").ToString.Split(":"c)
                     mNo6(0) = CInt(strSize(0))
@@ -254,13 +252,9 @@ Public Class FormSubp
                 gBeans.Dispose()
                 gBeans = Nothing
             End If
-            If ia IsNot Nothing Then
-                ia.Dispose()
-                ia = Nothing
-            End If
-            If intBeans IsNot Nothing Then
-                intBeans.Dispose()
-                intBeans = Nothing
+            If bmpBeans IsNot Nothing Then
+                bmpBeans.Dispose()
+                bmpBeans = Nothing
             End If
         End Try
     End Sub
@@ -271,11 +265,11 @@ Public Class FormSubp
 
         Try
             If e.Data.GetDataPresent(DataFormats.FileDrop) Then
-                Dim inStr As String()
+                Dim fStr As String()
                 Try
-                    inStr = CType(e.Data.GetData(DataFormats.FileDrop, False), String())
+                    fStr = CType(e.Data.GetData(DataFormats.FileDrop, False), String())
                     ' Only the first dropped file is checked, by extension and ignoring case.
-                    If inStr(0).EndsWith(".bmp", StringComparison.CurrentCultureIgnoreCase) OrElse inStr(0).EndsWith(".png", StringComparison.CurrentCultureIgnoreCase) Then
+                    If fStr(0).EndsWith(".bmp", StringComparison.CurrentCultureIgnoreCase) OrElse fStr(0).EndsWith(".png", StringComparison.CurrentCultureIgnoreCase) Then
                         e.Effect = DragDropEffects.Copy
                     Else
                         e.Effect = DragDropEffects.None
@@ -312,7 +306,6 @@ Public Class FormSubp
             Dim ctrlLbl As Label = DirectCast(sender, Label)
             Dim strLblName As String
             Dim fStr() As String = Nothing
-            Dim ffStr As String = Nothing
             Dim fname As String = Nothing
 
             Try
@@ -455,8 +448,7 @@ Public Class FormSubp
         Dim ia As System.Drawing.Imaging.ImageAttributes = Nothing
         Dim intZoomRate As Integer
         Dim Ktei As Rectangle
-        Dim intBeans As Bitmap
-        Dim BikiSize() As String = Nothing
+        Dim bmpBeans As Bitmap
 
         Try
             ''''''---------------------------------------------------------------------
@@ -490,8 +482,8 @@ Public Class FormSubp
 
             ' The canvas is the part size times the zoom, e.g. spsize "64:32" with the 512 option
             ' gives a 256 x 128 bitmap.
-            intBeans = New Bitmap(mSizeX * intZoomRate, mSizeY * intZoomRate)
-            gBeans = Graphics.FromImage(intBeans)
+            bmpBeans = New Bitmap(mSizeX * intZoomRate, mSizeY * intZoomRate)
+            gBeans = Graphics.FromImage(bmpBeans)
 
             ''---------------------------------------------------------------------
             '' ベース絵
@@ -506,7 +498,7 @@ Public Class FormSubp
             ''---------------------------------------------------------------------
             '' No1
             ''---------------------------------------------------------------------
-            If lblNo1.ForeColor = cOKcolor AndAlso picNo1.Image IsNot Nothing Then
+            If lblNo1.ForeColor = cOKColor AndAlso picNo1.Image IsNot Nothing Then
                 ' Slot rectangles are stored in unscaled part pixels and multiplied here, e.g.
                 ' ban1 "10:4:8:12" at zoom 2 gives the rectangle X=20, Y=8, W=16, H=24.
                 Ktei.X = mNo1(0) * intZoomRate
@@ -518,7 +510,7 @@ Public Class FormSubp
             ''---------------------------------------------------------------------
             '' No2
             ''---------------------------------------------------------------------
-            If lblNo2.ForeColor = cOKcolor AndAlso picNo2.Image IsNot Nothing Then
+            If lblNo2.ForeColor = cOKColor AndAlso picNo2.Image IsNot Nothing Then
                 Ktei.X = mNo2(0) * intZoomRate
                 Ktei.Y = mNo2(1) * intZoomRate
                 Ktei.Width = mNo2(2) * intZoomRate
@@ -528,7 +520,7 @@ Public Class FormSubp
             ''---------------------------------------------------------------------
             '' No3
             ''---------------------------------------------------------------------
-            If lblNo3.ForeColor = cOKcolor AndAlso picNo3.Image IsNot Nothing Then
+            If lblNo3.ForeColor = cOKColor AndAlso picNo3.Image IsNot Nothing Then
                 Ktei.X = mNo3(0) * intZoomRate
                 Ktei.Y = mNo3(1) * intZoomRate
                 Ktei.Width = mNo3(2) * intZoomRate
@@ -538,7 +530,7 @@ Public Class FormSubp
             ''---------------------------------------------------------------------
             '' No4
             ''---------------------------------------------------------------------
-            If lblNo4.ForeColor = cOKcolor AndAlso picNo4.Image IsNot Nothing Then
+            If lblNo4.ForeColor = cOKColor AndAlso picNo4.Image IsNot Nothing Then
                 Ktei.X = mNo4(0) * intZoomRate
                 Ktei.Y = mNo4(1) * intZoomRate
                 Ktei.Width = mNo4(2) * intZoomRate
@@ -548,7 +540,7 @@ Public Class FormSubp
             ''---------------------------------------------------------------------
             '' No5
             ''---------------------------------------------------------------------
-            If lblNo5.ForeColor = cOKcolor AndAlso picNo5.Image IsNot Nothing Then
+            If lblNo5.ForeColor = cOKColor AndAlso picNo5.Image IsNot Nothing Then
                 Ktei.X = mNo5(0) * intZoomRate
                 Ktei.Y = mNo5(1) * intZoomRate
                 Ktei.Width = mNo5(2) * intZoomRate
@@ -558,7 +550,7 @@ Public Class FormSubp
             ''---------------------------------------------------------------------
             '' No6
             ''---------------------------------------------------------------------
-            If lblNo6.ForeColor = cOKcolor AndAlso picNo6.Image IsNot Nothing Then
+            If lblNo6.ForeColor = cOKColor AndAlso picNo6.Image IsNot Nothing Then
                 Ktei.X = mNo6(0) * intZoomRate
                 Ktei.Y = mNo6(1) * intZoomRate
                 Ktei.Width = mNo6(2) * intZoomRate
@@ -573,7 +565,7 @@ Public Class FormSubp
                 picPreview.Image.Dispose()
                 picPreview.Image = Nothing
             End If
-            picPreview.Image = CType(intBeans.Clone, Image)
+            picPreview.Image = CType(bmpBeans.Clone, Image)
 
             If FormMain.mOldBanBitmap IsNot Nothing Then
                 FormMain.mOldBanBitmap.Dispose()
@@ -581,12 +573,12 @@ Public Class FormSubp
             End If
             ' A separate clone is kept on FormMain so the last preview survives this form closing
             ' and is shown again on the next part selection.
-            FormMain.mOldBanBitmap = CType(intBeans.Clone, Bitmap)
+            FormMain.mOldBanBitmap = CType(bmpBeans.Clone, Bitmap)
 
             ' Only the working bitmap is disposed; the two clones above stay in use.
-            If intBeans IsNot Nothing Then
-                intBeans.Dispose()
-                intBeans = Nothing
+            If bmpBeans IsNot Nothing Then
+                bmpBeans.Dispose()
+                bmpBeans = Nothing
             End If
 
         Catch ex As Exception
@@ -636,7 +628,7 @@ Public Class FormSubp
             End If
             ' Red marks the slot as disabled, so subImageCrt skips it even if an image is still
             ' loaded.
-            lblNo1.ForeColor = cNGcolor
+            lblNo1.ForeColor = cNGColor
 
             ''2
             lblNo2.AllowDrop = False
@@ -644,35 +636,35 @@ Public Class FormSubp
                 picNo2.Image.Dispose()
                 picNo2.Image = Nothing
             End If
-            lblNo2.ForeColor = cNGcolor
+            lblNo2.ForeColor = cNGColor
             ''3
             lblNo3.AllowDrop = False
             If inImgClr AndAlso picNo3.Image IsNot Nothing Then
                 picNo3.Image.Dispose()
                 picNo3.Image = Nothing
             End If
-            lblNo3.ForeColor = cNGcolor
+            lblNo3.ForeColor = cNGColor
             ''4
             lblNo4.AllowDrop = False
             If inImgClr AndAlso picNo4.Image IsNot Nothing Then
                 picNo4.Image.Dispose()
                 picNo4.Image = Nothing
             End If
-            lblNo4.ForeColor = cNGcolor
+            lblNo4.ForeColor = cNGColor
             ''5
             lblNo5.AllowDrop = False
             If inImgClr AndAlso picNo5.Image IsNot Nothing Then
                 picNo5.Image.Dispose()
                 picNo5.Image = Nothing
             End If
-            lblNo5.ForeColor = cNGcolor
+            lblNo5.ForeColor = cNGColor
             ''6
             lblNo6.AllowDrop = False
             If inImgClr AndAlso picNo6.Image IsNot Nothing Then
                 picNo6.Image.Dispose()
                 picNo6.Image = Nothing
             End If
-            lblNo6.ForeColor = cNGcolor
+            lblNo6.ForeColor = cNGColor
 
         Catch ex As Exception
             subErrMsgShow(ex.Message, System.Reflection.MethodBase.GetCurrentMethod().DeclaringType.ToString(), System.Reflection.MethodBase.GetCurrentMethod().Name)
@@ -684,11 +676,10 @@ Public Class FormSubp
     Private Sub subSaveFile()
         ' A bitmap built in memory has no file format of its own, so Save with only a file name
         ' writes it as PNG.
-        Dim intBeans As New Bitmap(mSizeX, mSizeY)
+        Dim bmpBeans As New Bitmap(mSizeX, mSizeY)
         Dim sfd As SaveFileDialog
 
         Try
-            sfd = Nothing
             ''---------------------------------------------------------------------
             ''  ダイアログ設定
             ''---------------------------------------------------------------------
@@ -703,22 +694,22 @@ Public Class FormSubp
                 sfd.InitialDirectory = System.Environment.GetFolderPath(System.Environment.SpecialFolder.Personal)
             End If
 
-            ' On cancel the Finally block still disposes intBeans.
+            ' On cancel the Finally block still disposes bmpBeans.
             If sfd.ShowDialog() <> DialogResult.OK Then
                 Exit Sub
             End If
 
             ''保存モード
-            intBeans.Dispose()
-            intBeans = CType(picPreview.Image.Clone, Bitmap)
-            intBeans.Save(sfd.FileName)
+            bmpBeans.Dispose()
+            bmpBeans = CType(picPreview.Image.Clone, Bitmap)
+            bmpBeans.Save(sfd.FileName)
 
         Catch ex As Exception
             subErrMsgShow(ex.Message, System.Reflection.MethodBase.GetCurrentMethod().DeclaringType.ToString(), System.Reflection.MethodBase.GetCurrentMethod().Name)
         Finally
-            If intBeans IsNot Nothing Then
-                intBeans.Dispose()
-                intBeans = Nothing
+            If bmpBeans IsNot Nothing Then
+                bmpBeans.Dispose()
+                bmpBeans = Nothing
             End If
         End Try
     End Sub
