@@ -18,12 +18,9 @@ Partial Public Class FormMain
     Private Sub subZahyoDataSet()
         Try
 
-            Dim mstrBuf() As String
+            Dim strBuf() As String
             Dim intZahyoMAX As Integer
             Dim intZahyoRatio As Integer
-            Dim i As Integer
-
-            mstrBuf = Nothing
 
             ' The first checked size wins. When neither radSize256 nor radSize512 is checked, the
             ' ratio stays 1, which is the base 128 grid.
@@ -39,82 +36,82 @@ Partial Public Class FormMain
             ' Stored coordinates are on a 128 grid and are stretched by the ratio. The limit is
             ' 128 at ratio 1, 256 at ratio 2 and 512 at ratio 4.
             intZahyoMAX = 128 * intZahyoRatio
-            i = intZahyoMAX - 1
+            Dim intPosMAX As Integer = intZahyoMAX - 1
 
             ' The maxima must be set before any Value below is assigned, because NumericUpDown
             ' rejects a Value outside Minimum to Maximum. Lowering a Maximum below the current
             ' Value pulls that Value down to the new Maximum. A position runs from 0 to the limit
             ' minus 1, and a size may reach the full limit. At 256, X and Y stop at 255 and W and
             ' H stop at 256.
-            numHoukouMakuX.Maximum = i
-            numHoukouMakuY.Maximum = i
+            numHoukouMakuX.Maximum = intPosMAX
+            numHoukouMakuY.Maximum = intPosMAX
             numHoukouMakuW.Maximum = intZahyoMAX
             numHoukouMakuH.Maximum = intZahyoMAX
 
-            numSyubetuFudaX.Maximum = i
-            numSyubetuFudaY.Maximum = i
+            numSyubetuFudaX.Maximum = intPosMAX
+            numSyubetuFudaY.Maximum = intPosMAX
             numSyubetuFudaW.Maximum = intZahyoMAX
             numSyubetuFudaH.Maximum = intZahyoMAX
 
-            numGousyaFudaX.Maximum = i
-            numGousyaFudaY.Maximum = i
+            numGousyaFudaX.Maximum = intPosMAX
+            numGousyaFudaY.Maximum = intPosMAX
             numGousyaFudaW.Maximum = intZahyoMAX
             numGousyaFudaH.Maximum = intZahyoMAX
 
-            numHeadMarkX.Maximum = i
-            numHeadMarkY.Maximum = i
+            numHeadMarkX.Maximum = intPosMAX
+            numHeadMarkY.Maximum = intPosMAX
             numHeadMarkW.Maximum = intZahyoMAX
             numHeadMarkH.Maximum = intZahyoMAX
 
-            numMakerPlateX.Maximum = i
-            numMakerPlateY.Maximum = i
+            numMakerPlateX.Maximum = intPosMAX
+            numMakerPlateY.Maximum = intPosMAX
             numMakerPlateW.Maximum = intZahyoMAX
             numMakerPlateH.Maximum = intZahyoMAX
 
-            numKumeiFudaX.Maximum = i
-            numKumeiFudaY.Maximum = i
+            numKumeiFudaX.Maximum = intPosMAX
+            numKumeiFudaY.Maximum = intPosMAX
             numKumeiFudaW.Maximum = intZahyoMAX
             numKumeiFudaH.Maximum = intZahyoMAX
 
-            numSyahyoX.Maximum = i
-            numSyahyoY.Maximum = i
+            numSyahyoX.Maximum = intPosMAX
+            numSyahyoY.Maximum = intPosMAX
             numSyahyoW.Maximum = intZahyoMAX
             numSyahyoH.Maximum = intZahyoMAX
 
-            numIkisakiMakuX.Maximum = i
-            numIkisakiMakuY.Maximum = i
+            numIkisakiMakuX.Maximum = intPosMAX
+            numIkisakiMakuY.Maximum = intPosMAX
             numIkisakiMakuW.Maximum = intZahyoMAX
             numIkisakiMakuH.Maximum = intZahyoMAX
 
-            numUnban1X.Maximum = i
-            numUnban1Y.Maximum = i
+            numUnban1X.Maximum = intPosMAX
+            numUnban1Y.Maximum = intPosMAX
             numUnban1W.Maximum = intZahyoMAX
             numUnban1H.Maximum = intZahyoMAX
 
-            numUnban2X.Maximum = i
-            numUnban2Y.Maximum = i
+            numUnban2X.Maximum = intPosMAX
+            numUnban2Y.Maximum = intPosMAX
             numUnban2W.Maximum = intZahyoMAX
             numUnban2H.Maximum = intZahyoMAX
 
-            numUnban3X.Maximum = i
-            numUnban3Y.Maximum = i
+            numUnban3X.Maximum = intPosMAX
+            numUnban3Y.Maximum = intPosMAX
             numUnban3W.Maximum = intZahyoMAX
             numUnban3H.Maximum = intZahyoMAX
 
-            numNoplateFX.Maximum = i
-            numNoplateFY.Maximum = i
+            numNoplateFX.Maximum = intPosMAX
+            numNoplateFY.Maximum = intPosMAX
             numNoplateFW.Maximum = intZahyoMAX
             numNoplateFH.Maximum = intZahyoMAX
-            numNoplateFbaseX.Maximum = i
-            numNoplateFbaseY.Maximum = i
+            numNoplateFbaseX.Maximum = intPosMAX
+            numNoplateFbaseY.Maximum = intPosMAX
             numNoplateFbaseW.Maximum = intZahyoMAX
             numNoplateFbaseH.Maximum = intZahyoMAX
-            numNoplateSX.Maximum = i
-            numNoplateSY.Maximum = i
+            numNoplateSX.Maximum = intPosMAX
+            numNoplateSY.Maximum = intPosMAX
             numNoplateSW.Maximum = intZahyoMAX
             numNoplateSH.Maximum = intZahyoMAX
-            numNoplateSbaseX.Maximum = i
-            numNoplateSbaseY.Maximum = i
+            numNoplateSbaseX.Maximum = intPosMAX
+            numNoplateSbaseY.Maximum = intPosMAX
             numNoplateSbaseW.Maximum = intZahyoMAX
             numNoplateSbaseH.Maximum = intZahyoMAX
 
@@ -142,18 +139,18 @@ Partial Public Class FormMain
                     ' a non-number, or a scaled value outside the control's range each throw, and
                     ' the inner Catch turns that into the warning below. Extra pieces after the
                     ' fourth are ignored.
-                    mstrBuf = madoPartsView(mintSelRow).Item("houkoumaku").ToString.Split(":"c)
+                    strBuf = madoPartsView(mintSelRow).Item("houkoumaku").ToString.Split(":"c)
                     ' With the 512 size, a stored "10:20:30:8" becomes 40, 80, 120 and 32.
-                    numHoukouMakuX.Value = CInt(mstrBuf(0)) * intZahyoRatio
-                    numHoukouMakuY.Value = CInt(mstrBuf(1)) * intZahyoRatio
-                    numHoukouMakuW.Value = CInt(mstrBuf(2)) * intZahyoRatio
-                    numHoukouMakuH.Value = CInt(mstrBuf(3)) * intZahyoRatio
+                    numHoukouMakuX.Value = CInt(strBuf(0)) * intZahyoRatio
+                    numHoukouMakuY.Value = CInt(strBuf(1)) * intZahyoRatio
+                    numHoukouMakuW.Value = CInt(strBuf(2)) * intZahyoRatio
+                    numHoukouMakuH.Value = CInt(strBuf(3)) * intZahyoRatio
                     ' The tooltips show the raw stored numbers, before scaling, so the user can
                     ' compare them with the source data at any texture size.
-                    ToolTip.SetToolTip(numHoukouMakuX, mstrBuf(0))
-                    ToolTip.SetToolTip(numHoukouMakuY, mstrBuf(1))
-                    ToolTip.SetToolTip(numHoukouMakuW, mstrBuf(2))
-                    ToolTip.SetToolTip(numHoukouMakuH, mstrBuf(3))
+                    ToolTip.SetToolTip(numHoukouMakuX, strBuf(0))
+                    ToolTip.SetToolTip(numHoukouMakuY, strBuf(1))
+                    ToolTip.SetToolTip(numHoukouMakuW, strBuf(2))
+                    ToolTip.SetToolTip(numHoukouMakuH, strBuf(3))
                 Catch ex As Exception
                     ' Values are assigned one by one, so a failure part-way leaves the earlier
                     ' controls holding new values and the later ones holding whatever they had
@@ -171,15 +168,15 @@ Partial Public Class FormMain
                 btnSyubetuFuda.Enabled = True
                 lblSyubetuFuda.ForeColor = cOKColor
                 Try
-                    mstrBuf = madoPartsView(mintSelRow).Item("syubetufuda").ToString.Split(":"c)
-                    numSyubetuFudaX.Value = CInt(mstrBuf(0)) * intZahyoRatio
-                    numSyubetuFudaY.Value = CInt(mstrBuf(1)) * intZahyoRatio
-                    numSyubetuFudaW.Value = CInt(mstrBuf(2)) * intZahyoRatio
-                    numSyubetuFudaH.Value = CInt(mstrBuf(3)) * intZahyoRatio
-                    ToolTip.SetToolTip(numSyubetuFudaX, mstrBuf(0))
-                    ToolTip.SetToolTip(numSyubetuFudaY, mstrBuf(1))
-                    ToolTip.SetToolTip(numSyubetuFudaW, mstrBuf(2))
-                    ToolTip.SetToolTip(numSyubetuFudaH, mstrBuf(3))
+                    strBuf = madoPartsView(mintSelRow).Item("syubetufuda").ToString.Split(":"c)
+                    numSyubetuFudaX.Value = CInt(strBuf(0)) * intZahyoRatio
+                    numSyubetuFudaY.Value = CInt(strBuf(1)) * intZahyoRatio
+                    numSyubetuFudaW.Value = CInt(strBuf(2)) * intZahyoRatio
+                    numSyubetuFudaH.Value = CInt(strBuf(3)) * intZahyoRatio
+                    ToolTip.SetToolTip(numSyubetuFudaX, strBuf(0))
+                    ToolTip.SetToolTip(numSyubetuFudaY, strBuf(1))
+                    ToolTip.SetToolTip(numSyubetuFudaW, strBuf(2))
+                    ToolTip.SetToolTip(numSyubetuFudaH, strBuf(3))
                 Catch ex As Exception
                     MessageBox.Show("種別札の座標データが不正です。", Me.Text, _
                                     MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -193,15 +190,15 @@ Partial Public Class FormMain
                 btnGousyaFuda.Enabled = True
                 lblGousyaFuda.ForeColor = cOKColor
                 Try
-                    mstrBuf = madoPartsView(mintSelRow).Item("gousyafuda").ToString.Split(":"c)
-                    numGousyaFudaX.Value = CInt(mstrBuf(0)) * intZahyoRatio
-                    numGousyaFudaY.Value = CInt(mstrBuf(1)) * intZahyoRatio
-                    numGousyaFudaW.Value = CInt(mstrBuf(2)) * intZahyoRatio
-                    numGousyaFudaH.Value = CInt(mstrBuf(3)) * intZahyoRatio
-                    ToolTip.SetToolTip(numGousyaFudaX, mstrBuf(0))
-                    ToolTip.SetToolTip(numGousyaFudaY, mstrBuf(1))
-                    ToolTip.SetToolTip(numGousyaFudaW, mstrBuf(2))
-                    ToolTip.SetToolTip(numGousyaFudaH, mstrBuf(3))
+                    strBuf = madoPartsView(mintSelRow).Item("gousyafuda").ToString.Split(":"c)
+                    numGousyaFudaX.Value = CInt(strBuf(0)) * intZahyoRatio
+                    numGousyaFudaY.Value = CInt(strBuf(1)) * intZahyoRatio
+                    numGousyaFudaW.Value = CInt(strBuf(2)) * intZahyoRatio
+                    numGousyaFudaH.Value = CInt(strBuf(3)) * intZahyoRatio
+                    ToolTip.SetToolTip(numGousyaFudaX, strBuf(0))
+                    ToolTip.SetToolTip(numGousyaFudaY, strBuf(1))
+                    ToolTip.SetToolTip(numGousyaFudaW, strBuf(2))
+                    ToolTip.SetToolTip(numGousyaFudaH, strBuf(3))
                 Catch ex As Exception
                     MessageBox.Show("号車札の座標データが不正です。", Me.Text, _
                                     MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -215,15 +212,15 @@ Partial Public Class FormMain
                 btnHeadMark.Enabled = True
                 lblHeadMark.ForeColor = cOKColor
                 Try
-                    mstrBuf = madoPartsView(mintSelRow).Item("headmark").ToString.Split(":"c)
-                    numHeadMarkX.Value = CInt(mstrBuf(0)) * intZahyoRatio
-                    numHeadMarkY.Value = CInt(mstrBuf(1)) * intZahyoRatio
-                    numHeadMarkW.Value = CInt(mstrBuf(2)) * intZahyoRatio
-                    numHeadMarkH.Value = CInt(mstrBuf(3)) * intZahyoRatio
-                    ToolTip.SetToolTip(numHeadMarkX, mstrBuf(0))
-                    ToolTip.SetToolTip(numHeadMarkY, mstrBuf(1))
-                    ToolTip.SetToolTip(numHeadMarkW, mstrBuf(2))
-                    ToolTip.SetToolTip(numHeadMarkH, mstrBuf(3))
+                    strBuf = madoPartsView(mintSelRow).Item("headmark").ToString.Split(":"c)
+                    numHeadMarkX.Value = CInt(strBuf(0)) * intZahyoRatio
+                    numHeadMarkY.Value = CInt(strBuf(1)) * intZahyoRatio
+                    numHeadMarkW.Value = CInt(strBuf(2)) * intZahyoRatio
+                    numHeadMarkH.Value = CInt(strBuf(3)) * intZahyoRatio
+                    ToolTip.SetToolTip(numHeadMarkX, strBuf(0))
+                    ToolTip.SetToolTip(numHeadMarkY, strBuf(1))
+                    ToolTip.SetToolTip(numHeadMarkW, strBuf(2))
+                    ToolTip.SetToolTip(numHeadMarkH, strBuf(3))
                 Catch ex As Exception
                     MessageBox.Show("ﾍｯﾄﾞﾏｰｸの座標データが不正です。", Me.Text, _
                                     MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -237,15 +234,15 @@ Partial Public Class FormMain
                 btnMakerPlate.Enabled = True
                 lblMakerPlate.ForeColor = cOKColor
                 Try
-                    mstrBuf = madoPartsView(mintSelRow).Item("makerplate").ToString.Split(":"c)
-                    numMakerPlateX.Value = CInt(mstrBuf(0)) * intZahyoRatio
-                    numMakerPlateY.Value = CInt(mstrBuf(1)) * intZahyoRatio
-                    numMakerPlateW.Value = CInt(mstrBuf(2)) * intZahyoRatio
-                    numMakerPlateH.Value = CInt(mstrBuf(3)) * intZahyoRatio
-                    ToolTip.SetToolTip(numMakerPlateX, mstrBuf(0))
-                    ToolTip.SetToolTip(numMakerPlateY, mstrBuf(1))
-                    ToolTip.SetToolTip(numMakerPlateW, mstrBuf(2))
-                    ToolTip.SetToolTip(numMakerPlateH, mstrBuf(3))
+                    strBuf = madoPartsView(mintSelRow).Item("makerplate").ToString.Split(":"c)
+                    numMakerPlateX.Value = CInt(strBuf(0)) * intZahyoRatio
+                    numMakerPlateY.Value = CInt(strBuf(1)) * intZahyoRatio
+                    numMakerPlateW.Value = CInt(strBuf(2)) * intZahyoRatio
+                    numMakerPlateH.Value = CInt(strBuf(3)) * intZahyoRatio
+                    ToolTip.SetToolTip(numMakerPlateX, strBuf(0))
+                    ToolTip.SetToolTip(numMakerPlateY, strBuf(1))
+                    ToolTip.SetToolTip(numMakerPlateW, strBuf(2))
+                    ToolTip.SetToolTip(numMakerPlateH, strBuf(3))
                 Catch ex As Exception
                     MessageBox.Show("ﾒｰｶｰﾌﾟﾚｰﾄの座標データが不正です。", Me.Text, _
                                     MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -259,15 +256,15 @@ Partial Public Class FormMain
                 btnKumeiFuda.Enabled = True
                 lblKumeiFuda.ForeColor = cOKColor
                 Try
-                    mstrBuf = madoPartsView(mintSelRow).Item("kumeifuda").ToString.Split(":"c)
-                    numKumeiFudaX.Value = CInt(mstrBuf(0)) * intZahyoRatio
-                    numKumeiFudaY.Value = CInt(mstrBuf(1)) * intZahyoRatio
-                    numKumeiFudaW.Value = CInt(mstrBuf(2)) * intZahyoRatio
-                    numKumeiFudaH.Value = CInt(mstrBuf(3)) * intZahyoRatio
-                    ToolTip.SetToolTip(numKumeiFudaX, mstrBuf(0))
-                    ToolTip.SetToolTip(numKumeiFudaY, mstrBuf(1))
-                    ToolTip.SetToolTip(numKumeiFudaW, mstrBuf(2))
-                    ToolTip.SetToolTip(numKumeiFudaH, mstrBuf(3))
+                    strBuf = madoPartsView(mintSelRow).Item("kumeifuda").ToString.Split(":"c)
+                    numKumeiFudaX.Value = CInt(strBuf(0)) * intZahyoRatio
+                    numKumeiFudaY.Value = CInt(strBuf(1)) * intZahyoRatio
+                    numKumeiFudaW.Value = CInt(strBuf(2)) * intZahyoRatio
+                    numKumeiFudaH.Value = CInt(strBuf(3)) * intZahyoRatio
+                    ToolTip.SetToolTip(numKumeiFudaX, strBuf(0))
+                    ToolTip.SetToolTip(numKumeiFudaY, strBuf(1))
+                    ToolTip.SetToolTip(numKumeiFudaW, strBuf(2))
+                    ToolTip.SetToolTip(numKumeiFudaH, strBuf(3))
                 Catch ex As Exception
                     MessageBox.Show("区名札の座標データが不正です。", Me.Text, _
                                     MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -281,15 +278,15 @@ Partial Public Class FormMain
                 btnSyahyo.Enabled = True
                 lblSyahyo.ForeColor = cOKColor
                 Try
-                    mstrBuf = madoPartsView(mintSelRow).Item("syahyo").ToString.Split(":"c)
-                    numSyahyoX.Value = CInt(mstrBuf(0)) * intZahyoRatio
-                    numSyahyoY.Value = CInt(mstrBuf(1)) * intZahyoRatio
-                    numSyahyoW.Value = CInt(mstrBuf(2)) * intZahyoRatio
-                    numSyahyoH.Value = CInt(mstrBuf(3)) * intZahyoRatio
-                    ToolTip.SetToolTip(numSyahyoX, mstrBuf(0))
-                    ToolTip.SetToolTip(numSyahyoY, mstrBuf(1))
-                    ToolTip.SetToolTip(numSyahyoW, mstrBuf(2))
-                    ToolTip.SetToolTip(numSyahyoH, mstrBuf(3))
+                    strBuf = madoPartsView(mintSelRow).Item("syahyo").ToString.Split(":"c)
+                    numSyahyoX.Value = CInt(strBuf(0)) * intZahyoRatio
+                    numSyahyoY.Value = CInt(strBuf(1)) * intZahyoRatio
+                    numSyahyoW.Value = CInt(strBuf(2)) * intZahyoRatio
+                    numSyahyoH.Value = CInt(strBuf(3)) * intZahyoRatio
+                    ToolTip.SetToolTip(numSyahyoX, strBuf(0))
+                    ToolTip.SetToolTip(numSyahyoY, strBuf(1))
+                    ToolTip.SetToolTip(numSyahyoW, strBuf(2))
+                    ToolTip.SetToolTip(numSyahyoH, strBuf(3))
                 Catch ex As Exception
                     MessageBox.Show("車票の座標データが不正です。", Me.Text, _
                                    MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -303,15 +300,15 @@ Partial Public Class FormMain
                 btnIkisakiMaku.Enabled = True
                 lblIkisakiMaku.ForeColor = cOKColor
                 Try
-                    mstrBuf = madoPartsView(mintSelRow).Item("ikisakimaku").ToString.Split(":"c)
-                    numIkisakiMakuX.Value = CInt(mstrBuf(0)) * intZahyoRatio
-                    numIkisakiMakuY.Value = CInt(mstrBuf(1)) * intZahyoRatio
-                    numIkisakiMakuW.Value = CInt(mstrBuf(2)) * intZahyoRatio
-                    numIkisakiMakuH.Value = CInt(mstrBuf(3)) * intZahyoRatio
-                    ToolTip.SetToolTip(numIkisakiMakuX, mstrBuf(0))
-                    ToolTip.SetToolTip(numIkisakiMakuY, mstrBuf(1))
-                    ToolTip.SetToolTip(numIkisakiMakuW, mstrBuf(2))
-                    ToolTip.SetToolTip(numIkisakiMakuH, mstrBuf(3))
+                    strBuf = madoPartsView(mintSelRow).Item("ikisakimaku").ToString.Split(":"c)
+                    numIkisakiMakuX.Value = CInt(strBuf(0)) * intZahyoRatio
+                    numIkisakiMakuY.Value = CInt(strBuf(1)) * intZahyoRatio
+                    numIkisakiMakuW.Value = CInt(strBuf(2)) * intZahyoRatio
+                    numIkisakiMakuH.Value = CInt(strBuf(3)) * intZahyoRatio
+                    ToolTip.SetToolTip(numIkisakiMakuX, strBuf(0))
+                    ToolTip.SetToolTip(numIkisakiMakuY, strBuf(1))
+                    ToolTip.SetToolTip(numIkisakiMakuW, strBuf(2))
+                    ToolTip.SetToolTip(numIkisakiMakuH, strBuf(3))
                 Catch ex As Exception
                     MessageBox.Show("行先幕の座標データが不正です。", Me.Text, _
                                     MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -328,15 +325,15 @@ Partial Public Class FormMain
                 btnSubpart1.Enabled = True
                 lblUnban1.ForeColor = cOKColor
                 Try
-                    mstrBuf = madoPartsView(mintSelRow).Item("unban1").ToString.Split(":"c)
-                    numUnban1X.Value = CInt(mstrBuf(0)) * intZahyoRatio
-                    numUnban1Y.Value = CInt(mstrBuf(1)) * intZahyoRatio
-                    numUnban1W.Value = CInt(mstrBuf(2)) * intZahyoRatio
-                    numUnban1H.Value = CInt(mstrBuf(3)) * intZahyoRatio
-                    ToolTip.SetToolTip(numUnban1X, mstrBuf(0))
-                    ToolTip.SetToolTip(numUnban1Y, mstrBuf(1))
-                    ToolTip.SetToolTip(numUnban1W, mstrBuf(2))
-                    ToolTip.SetToolTip(numUnban1H, mstrBuf(3))
+                    strBuf = madoPartsView(mintSelRow).Item("unban1").ToString.Split(":"c)
+                    numUnban1X.Value = CInt(strBuf(0)) * intZahyoRatio
+                    numUnban1Y.Value = CInt(strBuf(1)) * intZahyoRatio
+                    numUnban1W.Value = CInt(strBuf(2)) * intZahyoRatio
+                    numUnban1H.Value = CInt(strBuf(3)) * intZahyoRatio
+                    ToolTip.SetToolTip(numUnban1X, strBuf(0))
+                    ToolTip.SetToolTip(numUnban1Y, strBuf(1))
+                    ToolTip.SetToolTip(numUnban1W, strBuf(2))
+                    ToolTip.SetToolTip(numUnban1H, strBuf(3))
                 Catch ex As Exception
                     MessageBox.Show("運行番号１の座標データが不正です。", Me.Text, _
                                     MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -351,15 +348,15 @@ Partial Public Class FormMain
                 btnSubpart2.Enabled = True
                 lblUnban2.ForeColor = cOKColor
                 Try
-                    mstrBuf = madoPartsView(mintSelRow).Item("unban2").ToString.Split(":"c)
-                    numUnban2X.Value = CInt(mstrBuf(0)) * intZahyoRatio
-                    numUnban2Y.Value = CInt(mstrBuf(1)) * intZahyoRatio
-                    numUnban2W.Value = CInt(mstrBuf(2)) * intZahyoRatio
-                    numUnban2H.Value = CInt(mstrBuf(3)) * intZahyoRatio
-                    ToolTip.SetToolTip(numUnban2X, mstrBuf(0))
-                    ToolTip.SetToolTip(numUnban2Y, mstrBuf(1))
-                    ToolTip.SetToolTip(numUnban2W, mstrBuf(2))
-                    ToolTip.SetToolTip(numUnban2H, mstrBuf(3))
+                    strBuf = madoPartsView(mintSelRow).Item("unban2").ToString.Split(":"c)
+                    numUnban2X.Value = CInt(strBuf(0)) * intZahyoRatio
+                    numUnban2Y.Value = CInt(strBuf(1)) * intZahyoRatio
+                    numUnban2W.Value = CInt(strBuf(2)) * intZahyoRatio
+                    numUnban2H.Value = CInt(strBuf(3)) * intZahyoRatio
+                    ToolTip.SetToolTip(numUnban2X, strBuf(0))
+                    ToolTip.SetToolTip(numUnban2Y, strBuf(1))
+                    ToolTip.SetToolTip(numUnban2W, strBuf(2))
+                    ToolTip.SetToolTip(numUnban2H, strBuf(3))
                 Catch ex As Exception
                     MessageBox.Show("運行番号２の座標データが不正です。", Me.Text, _
                                     MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -374,15 +371,15 @@ Partial Public Class FormMain
                 btnSubpart3.Enabled = True
                 lblUnban3.ForeColor = cOKColor
                 Try
-                    mstrBuf = madoPartsView(mintSelRow).Item("unban3").ToString.Split(":"c)
-                    numUnban3X.Value = CInt(mstrBuf(0)) * intZahyoRatio
-                    numUnban3Y.Value = CInt(mstrBuf(1)) * intZahyoRatio
-                    numUnban3W.Value = CInt(mstrBuf(2)) * intZahyoRatio
-                    numUnban3H.Value = CInt(mstrBuf(3)) * intZahyoRatio
-                    ToolTip.SetToolTip(numUnban3X, mstrBuf(0))
-                    ToolTip.SetToolTip(numUnban3Y, mstrBuf(1))
-                    ToolTip.SetToolTip(numUnban3W, mstrBuf(2))
-                    ToolTip.SetToolTip(numUnban3H, mstrBuf(3))
+                    strBuf = madoPartsView(mintSelRow).Item("unban3").ToString.Split(":"c)
+                    numUnban3X.Value = CInt(strBuf(0)) * intZahyoRatio
+                    numUnban3Y.Value = CInt(strBuf(1)) * intZahyoRatio
+                    numUnban3W.Value = CInt(strBuf(2)) * intZahyoRatio
+                    numUnban3H.Value = CInt(strBuf(3)) * intZahyoRatio
+                    ToolTip.SetToolTip(numUnban3X, strBuf(0))
+                    ToolTip.SetToolTip(numUnban3Y, strBuf(1))
+                    ToolTip.SetToolTip(numUnban3W, strBuf(2))
+                    ToolTip.SetToolTip(numUnban3H, strBuf(3))
                 Catch ex As Exception
                     MessageBox.Show("運行番号３の座標データが不正です。", Me.Text, _
                                     MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -405,15 +402,15 @@ Partial Public Class FormMain
                 numNoStringFX.Enabled = True
                 numNoStringFY.Enabled = True
                 Try
-                    mstrBuf = madoPartsView(mintSelRow).Item("noplatef").ToString.Split(":"c)
-                    numNoplateFX.Value = CInt(mstrBuf(0)) * intZahyoRatio
-                    numNoplateFY.Value = CInt(mstrBuf(1)) * intZahyoRatio
-                    numNoplateFW.Value = CInt(mstrBuf(2)) * intZahyoRatio
-                    numNoplateFH.Value = CInt(mstrBuf(3)) * intZahyoRatio
-                    ToolTip.SetToolTip(numNoplateFX, mstrBuf(0))
-                    ToolTip.SetToolTip(numNoplateFY, mstrBuf(1))
-                    ToolTip.SetToolTip(numNoplateFW, mstrBuf(2))
-                    ToolTip.SetToolTip(numNoplateFH, mstrBuf(3))
+                    strBuf = madoPartsView(mintSelRow).Item("noplatef").ToString.Split(":"c)
+                    numNoplateFX.Value = CInt(strBuf(0)) * intZahyoRatio
+                    numNoplateFY.Value = CInt(strBuf(1)) * intZahyoRatio
+                    numNoplateFW.Value = CInt(strBuf(2)) * intZahyoRatio
+                    numNoplateFH.Value = CInt(strBuf(3)) * intZahyoRatio
+                    ToolTip.SetToolTip(numNoplateFX, strBuf(0))
+                    ToolTip.SetToolTip(numNoplateFY, strBuf(1))
+                    ToolTip.SetToolTip(numNoplateFW, strBuf(2))
+                    ToolTip.SetToolTip(numNoplateFH, strBuf(3))
                 Catch ex As Exception
                     MessageBox.Show("ﾅﾝﾊﾞｰﾌﾟﾚｰﾄ(ﾌﾛﾝﾄ)の座標データが不正です。", _
                                     Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -429,15 +426,15 @@ Partial Public Class FormMain
                 btnNoplateFbase.Enabled = True
                 lblNoplateFbase.ForeColor = cOKColor
                 Try
-                    mstrBuf = madoPartsView(mintSelRow).Item("noplatefbase").ToString.Split(":"c)
-                    numNoplateFbaseX.Value = CInt(mstrBuf(0)) * intZahyoRatio
-                    numNoplateFbaseY.Value = CInt(mstrBuf(1)) * intZahyoRatio
-                    numNoplateFbaseW.Value = CInt(mstrBuf(2)) * intZahyoRatio
-                    numNoplateFbaseH.Value = CInt(mstrBuf(3)) * intZahyoRatio
-                    ToolTip.SetToolTip(numNoplateFbaseX, mstrBuf(0))
-                    ToolTip.SetToolTip(numNoplateFbaseY, mstrBuf(1))
-                    ToolTip.SetToolTip(numNoplateFbaseW, mstrBuf(2))
-                    ToolTip.SetToolTip(numNoplateFbaseH, mstrBuf(3))
+                    strBuf = madoPartsView(mintSelRow).Item("noplatefbase").ToString.Split(":"c)
+                    numNoplateFbaseX.Value = CInt(strBuf(0)) * intZahyoRatio
+                    numNoplateFbaseY.Value = CInt(strBuf(1)) * intZahyoRatio
+                    numNoplateFbaseW.Value = CInt(strBuf(2)) * intZahyoRatio
+                    numNoplateFbaseH.Value = CInt(strBuf(3)) * intZahyoRatio
+                    ToolTip.SetToolTip(numNoplateFbaseX, strBuf(0))
+                    ToolTip.SetToolTip(numNoplateFbaseY, strBuf(1))
+                    ToolTip.SetToolTip(numNoplateFbaseW, strBuf(2))
+                    ToolTip.SetToolTip(numNoplateFbaseH, strBuf(3))
                 Catch ex As Exception
                     MessageBox.Show("ﾅﾝﾊﾞｰﾌﾟﾚｰﾄﾍﾞｰｽ(ﾌﾛﾝﾄ)の座標データが不正です。", _
                                     Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -458,15 +455,15 @@ Partial Public Class FormMain
                 numNoStringSX.Enabled = True
                 numNoStringSY.Enabled = True
                 Try
-                    mstrBuf = madoPartsView(mintSelRow).Item("noplates").ToString.Split(":"c)
-                    numNoplateSX.Value = CInt(mstrBuf(0)) * intZahyoRatio
-                    numNoplateSY.Value = CInt(mstrBuf(1)) * intZahyoRatio
-                    numNoplateSW.Value = CInt(mstrBuf(2)) * intZahyoRatio
-                    numNoplateSH.Value = CInt(mstrBuf(3)) * intZahyoRatio
-                    ToolTip.SetToolTip(numNoplateSX, mstrBuf(0))
-                    ToolTip.SetToolTip(numNoplateSY, mstrBuf(1))
-                    ToolTip.SetToolTip(numNoplateSW, mstrBuf(2))
-                    ToolTip.SetToolTip(numNoplateSH, mstrBuf(3))
+                    strBuf = madoPartsView(mintSelRow).Item("noplates").ToString.Split(":"c)
+                    numNoplateSX.Value = CInt(strBuf(0)) * intZahyoRatio
+                    numNoplateSY.Value = CInt(strBuf(1)) * intZahyoRatio
+                    numNoplateSW.Value = CInt(strBuf(2)) * intZahyoRatio
+                    numNoplateSH.Value = CInt(strBuf(3)) * intZahyoRatio
+                    ToolTip.SetToolTip(numNoplateSX, strBuf(0))
+                    ToolTip.SetToolTip(numNoplateSY, strBuf(1))
+                    ToolTip.SetToolTip(numNoplateSW, strBuf(2))
+                    ToolTip.SetToolTip(numNoplateSH, strBuf(3))
                 Catch ex As Exception
                     MessageBox.Show("ﾅﾝﾊﾞｰﾌﾟﾚｰﾄ(ｻｲﾄﾞ)の座標データが不正です。", Me.Text, _
                                     MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -480,15 +477,15 @@ Partial Public Class FormMain
                 btnNoplateSbase.Enabled = True
                 lblNoplateSbase.ForeColor = cOKColor
                 Try
-                    mstrBuf = madoPartsView(mintSelRow).Item("noplatesbase").ToString.Split(":"c)
-                    numNoplateSbaseX.Value = CInt(mstrBuf(0)) * intZahyoRatio
-                    numNoplateSbaseY.Value = CInt(mstrBuf(1)) * intZahyoRatio
-                    numNoplateSbaseW.Value = CInt(mstrBuf(2)) * intZahyoRatio
-                    numNoplateSbaseH.Value = CInt(mstrBuf(3)) * intZahyoRatio
-                    ToolTip.SetToolTip(numNoplateSbaseX, mstrBuf(0))
-                    ToolTip.SetToolTip(numNoplateSbaseY, mstrBuf(1))
-                    ToolTip.SetToolTip(numNoplateSbaseW, mstrBuf(2))
-                    ToolTip.SetToolTip(numNoplateSbaseH, mstrBuf(3))
+                    strBuf = madoPartsView(mintSelRow).Item("noplatesbase").ToString.Split(":"c)
+                    numNoplateSbaseX.Value = CInt(strBuf(0)) * intZahyoRatio
+                    numNoplateSbaseY.Value = CInt(strBuf(1)) * intZahyoRatio
+                    numNoplateSbaseW.Value = CInt(strBuf(2)) * intZahyoRatio
+                    numNoplateSbaseH.Value = CInt(strBuf(3)) * intZahyoRatio
+                    ToolTip.SetToolTip(numNoplateSbaseX, strBuf(0))
+                    ToolTip.SetToolTip(numNoplateSbaseY, strBuf(1))
+                    ToolTip.SetToolTip(numNoplateSbaseW, strBuf(2))
+                    ToolTip.SetToolTip(numNoplateSbaseH, strBuf(3))
                 Catch ex As Exception
                     MessageBox.Show("ﾅﾝﾊﾞｰﾌﾟﾚｰﾄﾍﾞｰｽ(ｻｲﾄﾞ)の座標データが不正です。", _
                                     Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
