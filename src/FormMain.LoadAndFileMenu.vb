@@ -312,8 +312,7 @@ Partial Public Class FormMain
     'フォルダ指定
     Private Sub MenusToolCastamu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenusToolCastamu.Click
         Try
-            Dim folderDlg As FolderBrowserDialog = Nothing
-            folderDlg = New FolderBrowserDialog
+            Dim folderDlg As New FolderBrowserDialog
 
             folderDlg.Description = "通常使用する格納フォルダを指定して下さい。"
             ' The folder is changed only when the user presses OK. Here it is kept only in

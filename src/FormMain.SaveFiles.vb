@@ -9,12 +9,9 @@ Partial Public Class FormMain
     Inherits System.Windows.Forms.Form
 
     Private Sub subSaveFile()
-        Dim mcurBmpPreview As Bitmap = New Bitmap(128, 128)
+        Dim curBmpPreview As Bitmap = New Bitmap(128, 128)
         Try
-            Dim newSaveFileDialog As SaveFileDialog
-            newSaveFileDialog = Nothing
-
-            newSaveFileDialog = New SaveFileDialog
+            Dim newSaveFileDialog As New SaveFileDialog
             newSaveFileDialog.Filter = "PNGファイル(*.png)|*.png" & _
                                        "|BMPファイル(*.bmp)|*.bmp"
             newSaveFileDialog.DefaultExt = "png"
@@ -34,16 +31,15 @@ Partial Public Class FormMain
 
             ' Clone so the saved copy, not the image the picture box still shows, is what Finally
             ' disposes.
-            mcurBmpPreview.Dispose()
-            mcurBmpPreview = CType(picPreview.Image.Clone, Bitmap)
+            curBmpPreview.Dispose()
+            curBmpPreview = CType(picPreview.Image.Clone, Bitmap)
 
-            Dim bolBmp As Boolean = True
             ' Case-insensitive, so ".BMP" also saves as BMP; any other name, extension or none, is
             ' written as PNG, matching DefaultExt.
-            If newSaveFileDialog.FileName.EndsWith(".bmp", StringComparison.CurrentCultureIgnoreCase) = bolBmp Then
-                mcurBmpPreview.Save(newSaveFileDialog.FileName, ImageFormat.Bmp)
+            If newSaveFileDialog.FileName.EndsWith(".bmp", StringComparison.CurrentCultureIgnoreCase) Then
+                curBmpPreview.Save(newSaveFileDialog.FileName, ImageFormat.Bmp)
             Else
-                mcurBmpPreview.Save(newSaveFileDialog.FileName, ImageFormat.Png)
+                curBmpPreview.Save(newSaveFileDialog.FileName, ImageFormat.Png)
             End If
 
         Catch ex As Exception
@@ -51,22 +47,19 @@ Partial Public Class FormMain
                            System.Reflection.MethodBase.GetCurrentMethod.DeclaringType.ToString, _
                            System.Reflection.MethodBase.GetCurrentMethod.Name)
         Finally
-            If Not (mcurBmpPreview Is Nothing) Then
-                mcurBmpPreview.Dispose()
-                mcurBmpPreview = Nothing
+            If Not (curBmpPreview Is Nothing) Then
+                curBmpPreview.Dispose()
+                curBmpPreview = Nothing
             End If
         End Try
     End Sub
 
     Private Sub subSaveSetting()
 
-        Dim intAppPathData As Integer
-
         Try
             Dim curFS As FileStream
             ' mAppsets must already hold at least four slots; indexes 0 to 3 keep this fixed key
             ' order.
-            intAppPathData = mAppsets.Length
 
         'SaveDir
             If mAppsets(0) Is Nothing Then mAppsets(0) = New AppSetting
