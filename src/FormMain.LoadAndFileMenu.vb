@@ -78,12 +78,12 @@ Partial Public Class FormMain
             ' and the check below then supplies defaults, so a missing or broken file never stops
             ' start-up.
             Try
-                Dim sr As System.Xml.Serialization.XmlSerializer = _
+                Dim serializer As System.Xml.Serialization.XmlSerializer = _
                     New System.Xml.Serialization.XmlSerializer(GetType(AppSetting()))
                 'ファイルを開く
                 fs = New System.IO.FileStream(Application.StartupPath & "\XMLDB\AppSetting.xml", System.IO.FileMode.Open)
                 'XMLファイルから読み込み、逆シリアル化する
-                mAppsets = CType(sr.Deserialize(fs), AppSetting())
+                mAppsets = CType(serializer.Deserialize(fs), AppSetting())
                 '閉じる
                 fs.Close()
             Catch ex As System.Exception

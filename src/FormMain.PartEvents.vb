@@ -79,13 +79,13 @@ Partial Public Class FormMain
 
 
         Dim l_Label As Label
-        Dim l_String As String
+        Dim l_FileName As String
         Dim paths() As String
         Dim sampleFile As String
 
         Dim intNoImage1 As Integer
         Dim intNoImage2 As Integer
-        Dim intSSX As Integer
+        Dim intPoint As Integer
         
         Try
 
@@ -95,22 +95,22 @@ Partial Public Class FormMain
             sampleFile = Nothing
 
             paths = Nothing
-            l_String = Nothing
+            l_FileName = Nothing
 
             ' An unreadable drop ends the handler with no message and leaves the preview and save
             ' buttons as they were.
             Try
                 paths = CType(e.Data.GetData(DataFormats.FileDrop, False), String())
-                l_String = paths(0)
+                l_FileName = paths(0)
             Catch ex As Exception
                 Exit Sub
             End Try
-            Dim bln As Boolean = paths(0).EndsWith(".bmp", StringComparison.CurrentCultureIgnoreCase) _
+            Dim blnImageFile As Boolean = paths(0).EndsWith(".bmp", StringComparison.CurrentCultureIgnoreCase) _
                     OrElse paths(0).EndsWith(".png", StringComparison.CurrentCultureIgnoreCase)
 
             ' A drop that is not .bmp or .png loads nothing, but the button state below is still
             ' refreshed.
-            Select Case bln
+            Select Case blnImageFile
 
                 Case True
                     'BASEファイルセット
@@ -124,16 +124,16 @@ Partial Public Class FormMain
                             ' path. For "C:\cars\ec.png" it is 11, so the sample path becomes
                             ' "C:\cars\ec_tsmp.png". With no dot, sampleFile stays Nothing and the
                             ' catch below keeps the error image.
-                            intSSX = InStrRev(l_String, ".")
-                            If intSSX > 0 Then
-                                sampleFile = l_String.Substring(0, intSSX - 1) & "_tsmp" & l_String.Substring(intSSX - 1)
+                            intPoint = InStrRev(l_FileName, ".")
+                            If intPoint > 0 Then
+                                sampleFile = l_FileName.Substring(0, intPoint - 1) & "_tsmp" & l_FileName.Substring(intPoint - 1)
                             End If
                             ' The error image is shown first, so a failed sample load never leaves
                             ' the previous sample on screen. It is a clone, so the box does not
                             ' share the ErrorImage instance itself.
                             picSampleFile.Image = DirectCast(picSampleFile.ErrorImage.Clone(), Image)
                             Try
-                                picBaseFile.Load(l_String)
+                                picBaseFile.Load(l_FileName)
                             Catch ex As Exception
 
                                 ' If the base cannot be loaded, the error goes to the outer
@@ -165,55 +165,55 @@ Partial Public Class FormMain
                                 picHoukouMaku.Image.Dispose()
                                 picHoukouMaku.Image = Nothing
                             End If
-                            picHoukouMaku.Load(l_String)
+                            picHoukouMaku.Load(l_FileName)
                         Case "LBLSYUBETUFUDA"
                             If picSyubetuFuda.Image IsNot Nothing Then
                                 picSyubetuFuda.Image.Dispose()
                                 picSyubetuFuda.Image = Nothing
                             End If
-                            picSyubetuFuda.Load(l_String)
+                            picSyubetuFuda.Load(l_FileName)
                         Case "LBLGOUSYAFUDA"
                             If picGousyaFuda.Image IsNot Nothing Then
                                 picGousyaFuda.Image.Dispose()
                                 picGousyaFuda.Image = Nothing
                             End If
-                            picGousyaFuda.Load(l_String)
+                            picGousyaFuda.Load(l_FileName)
                         Case "LBLHEADMARK"
                             If picHeadMark.Image IsNot Nothing Then
                                 picHeadMark.Image.Dispose()
                                 picHeadMark.Image = Nothing
                             End If
-                            picHeadMark.Load(l_String)
+                            picHeadMark.Load(l_FileName)
                         Case "LBLMAKERPLATE"
                             If picMakerPlate.Image IsNot Nothing Then
                                 picMakerPlate.Image.Dispose()
                                 picMakerPlate.Image = Nothing
                             End If
-                            picMakerPlate.Load(l_String)
+                            picMakerPlate.Load(l_FileName)
                         Case "LBLKUMEIFUDA"
                             If picKumeiFuda.Image IsNot Nothing Then
                                 picKumeiFuda.Image.Dispose()
                                 picKumeiFuda.Image = Nothing
                             End If
-                            picKumeiFuda.Load(l_String)
+                            picKumeiFuda.Load(l_FileName)
                         Case "LBLSYAHYO"
                             If picSyahyo.Image IsNot Nothing Then
                                 picSyahyo.Image.Dispose()
                                 picSyahyo.Image = Nothing
                             End If
-                            picSyahyo.Load(l_String)
+                            picSyahyo.Load(l_FileName)
                         Case "LBLIKISAKIMAKU"
                             If picIkisakiMaku.Image IsNot Nothing Then
                                 picIkisakiMaku.Image.Dispose()
                                 picIkisakiMaku.Image = Nothing
                             End If
-                            picIkisakiMaku.Load(l_String)
+                            picIkisakiMaku.Load(l_FileName)
                         Case "LBLUNBAN1"
                             If picUnban1.Image IsNot Nothing Then
                                 picUnban1.Image.Dispose()
                                 picUnban1.Image = Nothing
                             End If
-                            picUnban1.Load(l_String)
+                            picUnban1.Load(l_FileName)
 
                         Case "LBLUNBAN2"
                             If picUnban2.Image IsNot Nothing Then
@@ -221,21 +221,21 @@ Partial Public Class FormMain
                                 picUnban2.Image = Nothing
 
                             End If
-                            picUnban2.Load(l_String)
+                            picUnban2.Load(l_FileName)
                         Case "LBLUNBAN3"
                             If picUnban3.Image IsNot Nothing Then
                                 picUnban3.Image.Dispose()
                                 picUnban3.Image = Nothing
 
                             End If
-                            picUnban3.Load(l_String)
+                            picUnban3.Load(l_FileName)
                         Case "LBLNOPLATEF"
                             ' The plate text is added through fncNoImageAdd with the current plate
                             ' size and text position. A nonzero result becomes the new X position
                             ' and zero leaves X as it is. A result outside the NumericUpDown's
                             ' Minimum and Maximum makes the assignment throw, and the outer
                             ' handler reports it.
-                            intNoImage1 = fncNoImageAdd(picNoplateF, l_String, CInt(numNoplateFW.Value), CInt(numNoplateFH.Value), CInt(numNoStringFX.Value), CInt(numNoStringFY.Value))
+                            intNoImage1 = fncNoImageAdd(picNoplateF, l_FileName, CInt(numNoplateFW.Value), CInt(numNoplateFH.Value), CInt(numNoStringFX.Value), CInt(numNoStringFY.Value))
                             If intNoImage1 <> 0 Then
                                 numNoStringFX.Value = intNoImage1
                             End If
@@ -244,9 +244,9 @@ Partial Public Class FormMain
                                 picNoplateFbase.Image.Dispose()
                                 picNoplateFbase.Image = Nothing
                             End If
-                            picNoplateFbase.Load(l_String)
+                            picNoplateFbase.Load(l_FileName)
                         Case "LBLNOPLATES"
-                            intNoImage2 = fncNoImageAdd(picNoplateS, l_String, CInt(numNoplateSW.Value), CInt(numNoplateSH.Value), CInt(numNoStringSX.Value), CInt(numNoStringSY.Value))
+                            intNoImage2 = fncNoImageAdd(picNoplateS, l_FileName, CInt(numNoplateSW.Value), CInt(numNoplateSH.Value), CInt(numNoStringSX.Value), CInt(numNoStringSY.Value))
                             If intNoImage2 <> 0 Then
                                 numNoStringSX.Value = intNoImage2
                             End If
@@ -255,7 +255,7 @@ Partial Public Class FormMain
                                 picNoplateSbase.Image.Dispose()
                                 picNoplateSbase.Image = Nothing
                             End If
-                            picNoplateSbase.Load(l_String)
+                            picNoplateSbase.Load(l_FileName)
                     End Select
 
             End Select
@@ -366,7 +366,7 @@ Partial Public Class FormMain
     ''' This is raised for both buttons on every switch. The mode follows the sender's name, not its
     ''' Checked state, so the result is whatever the last raised event sets.
     ''' </summary>
-    Private Sub radPicNormal_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles radPicNormal.CheckedChanged, radPicJust.CheckedChanged
+    Private Sub radPic_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles radPicNormal.CheckedChanged, radPicJust.CheckedChanged
         Try
             If CType(sender, RadioButton).Name.ToUpper = "RADPICJUST" Then
                 picGousyaFuda.SizeMode = PictureBoxSizeMode.Zoom
