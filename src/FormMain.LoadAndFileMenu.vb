@@ -74,9 +74,9 @@ Partial Public Class FormMain
             ToolTip.SetToolTip(radPicJust, lstrTOOLTIP)
             'Appセットファイル読込：Xml
             Dim fs As System.IO.FileStream = Nothing
-            ' Any failure reading the settings file is ignored on purpose. mAppsets stays Nothing,
-            ' and the check below then supplies defaults, so a missing or broken file never stops
-            ' start-up.
+            ' Any failure reading the settings file is ignored on purpose. mAppsets keeps its empty
+            ' slots, and the checks below then supply defaults, so a missing or broken file never
+            ' stops start-up.
             Try
                 Dim serializer As System.Xml.Serialization.XmlSerializer = _
                     New System.Xml.Serialization.XmlSerializer(GetType(AppSetting()))

@@ -67,8 +67,8 @@ Partial Public Class FormMain
 
 
     ''' <summary>
-    ''' Nothing means no temporary preview directory has been set yet. Code that builds a path from
-    ''' this must allow for that case.
+    ''' The default save folder (Tools menu). Nothing until the settings are read, and empty when no
+    ''' folder has been chosen; code that builds a path from this must allow for both.
     ''' </summary>
     Friend mstrSaveDir As String = Nothing  'プレビュー時の一時ファイル置き場ディレクトリパス
 
